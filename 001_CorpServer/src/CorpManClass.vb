@@ -113,7 +113,7 @@ Public Class LiveFiles
 End Class
 Public Class Genn
     Private CR As New Encryption64
-    Private Function KeyGen(ByVal username As String, ByVal var1, ByVal var2, ByVal var3, ByVal var4) As String
+    Private Function KeyGen(ByVal username As String, ByVal var1 As Object, ByVal var2 As Object, ByVal var3 As Object, ByVal var4 As Object) As String
         Dim Q, A, r1, r2, r3, r4, y1, y2, y3
         Q = Len(username)
         A = Asc(Left(username, 1))
@@ -204,8 +204,8 @@ Public Class Genn
             Case 0
                 If S = "" And E = "" Then
                     DX2 = CStr(DateAdd(DateInterval.Month, 1, DateTime.Parse(CStr(Now), Cul)))
-                    S = CStr(Month(Now)) & "-" & CStr(Day(Now)) & "-" & CStr(Year(Now))
-                    E = CStr(Month(CDate(DX2))) & "-" & CStr(Day(CDate(DX2))) & "-" & CStr(Year(CDate(DX2)))
+                    S = CStr(Month(Now)) & "-" & CStr(DateAndTime.Day(Now)) & "-" & CStr(Year(Now))
+                    E = CStr(Month(CDate(DX2))) & "-" & CStr(DateAndTime.Day(CDate(DX2))) & "-" & CStr(Year(CDate(DX2)))
                 End If
                 DX = Mid(U, 1, 8)
                 Do Until Len(DX) = 8
@@ -216,8 +216,8 @@ Public Class Genn
             Case 1
                 If S = "" And E = "" Then
                     DX1 = CStr(DateAdd(DateInterval.Year, 1, DateTime.Parse(CStr(Now), Cul)))
-                    S = CStr(Month(Now)) & "-" & CStr(Day(Now)) & "-" & CStr(Year(Now))
-                    E = CStr(Month(CDate(DX1))) & "-" & CStr(Day(CDate(DX1))) & "-" & CStr(Year(CDate(DX1)))
+                    S = CStr(Month(Now)) & "-" & CStr(DateAndTime.Day(Now)) & "-" & CStr(Year(Now))
+                    E = CStr(Month(CDate(DX1))) & "-" & CStr(DateAndTime.Day(CDate(DX1))) & "-" & CStr(Year(CDate(DX1)))
                 End If
                 DX = Mid(U, 1, 8)
                 Do Until Len(DX) = 8
@@ -226,8 +226,8 @@ Public Class Genn
                 GENKEY = GenString(U, S, CStr(I) & "", E)
                 Enc = CR.EncryptToBase64String(GENKEY, DX)
             Case 2
-                S = CStr(Month(CDate(S))) & "-" & CStr(Day(CDate(S))) & "-" & CStr(Year(CDate(S)))
-                E = CStr(Month(CDate(E))) & "-" & CStr(Day(CDate(E))) & "-" & CStr(Year(CDate(E)))
+                S = CStr(Month(CDate(S))) & "-" & CStr(DateAndTime.Day(CDate(S))) & "-" & CStr(Year(CDate(S)))
+                E = CStr(Month(CDate(E))) & "-" & CStr(DateAndTime.Day(CDate(E))) & "-" & CStr(Year(CDate(E)))
                 DX = Mid(U, 1, 8)
                 Do Until Len(DX) = 8
                     DX = DX & "L"
@@ -396,3 +396,38 @@ Public Class Genn
         End Try
     End Function
 End Class
+''' <summary>
+''' Change stamps, one per list the admin console keeps; a new Crypto.genKey(5) value tells the
+''' console to pull that list again. The console's DataSync has the same ten, in this order.
+''' </summary>
+Public Structure DataSync
+    Public Clients As String
+    Public Groups As String
+    Public Networks As String
+    Public Users As String
+    Public Options As String
+    Public LoggedUsers As String
+    Public MSI As String
+    Public CHAT As String
+    Public Schedule As String
+    Public LiveFiles As String
+End Structure
+Public Class OptValue
+    Public NetProbe As Integer
+    Public SnapProbe As Integer
+    Public AutoUpdate As Short
+End Class
+''' <summary>The server's licence: user, start and end date, and seat count.</summary>
+Public Structure KObj
+    Public User As String
+    Public DS As Date
+    Public DE As Date
+    Public C As Integer
+End Structure
+Public Class MiRoutines
+End Class
+Public Delegate Sub DoDispDataTHRD(ByVal Value As String)
+Namespace Base
+    Module modGeneral
+    End Module
+End Namespace

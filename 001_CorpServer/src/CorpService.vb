@@ -94,12 +94,12 @@ Public Class CorpService
     Protected Overrides Sub OnStop()
         PF.ForceClose = 1
         PF.NF.Visible = False
-        PF.Close()
+        PF.Invoke(New MethodInvoker(AddressOf PF.Close))
     End Sub
 
     Protected Overrides Sub OnShutdown()
         PF.ForceClose = 1
         PF.NF.Visible = False
-        PF.Close()
+        PF.Invoke(New MethodInvoker(AddressOf PF.Close))
     End Sub
 End Class

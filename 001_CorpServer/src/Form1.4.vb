@@ -114,6 +114,8 @@ Partial Public Class Form1
             For I = 0 To ClientList.Count - 1
 
                 LastCheck = ""
+                hS = ""
+                Infec = "0"
                 If ClientList.Count <= I Then
                     Exit For
                 End If

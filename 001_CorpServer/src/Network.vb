@@ -59,6 +59,22 @@ Public Class Network
         Dim c As New CallPC(IP, Me)
         Threading.ThreadPool.QueueUserWorkItem(AddressOf c.GetMAC)
     End Sub
+    ''' <summary>
+    ''' Probes every address from StartIp to EndIp, both included.
+    ''' </summary>
+    Public Sub ProbeNetwork(ByVal PNet As NetworkOBJ)
+        Try
+            Dim S As String() = Split(PNet.StartIp, ".")
+            Dim E As String() = Split(PNet.EndIp, ".")
+            Dim First As Long = ((CLng(S(0)) * 256 + CLng(S(1))) * 256 + CLng(S(2))) * 256 + CLng(S(3))
+            Dim Last As Long = ((CLng(E(0)) * 256 + CLng(E(1))) * 256 + CLng(E(2))) * 256 + CLng(E(3))
+            For N As Long = First To Last
+                ProbePC((N >> 24) & "." & ((N >> 16) And 255) & "." & ((N >> 8) And 255) & "." & (N And 255))
+            Next
+        Catch ex As Exception
+            Svr.ErrReport.AddError("2002:" & ex.Message)
+        End Try
+    End Sub
     Public Sub CheckStatus(ByVal PNet As NetworkOBJ)
         Dim S As String()
         S = Split(PNet.StartIp, ".")
@@ -88,9 +104,9 @@ Public Class Network
 
     End Sub
     Public Sub New(ByRef s As Form1)
-        ' Keeps the executable's folder without a trailing backslash. Every file path adds
-        ' "\name.xml" to it.
-        RootFolder = Mid(Application.ExecutablePath, 1, InStrRev(Application.ExecutablePath, "\") - 1)
+        ' Keeps the folder of the server's own assembly (not the service host's) without a
+        ' trailing separator. Every file path adds "\name.xml" to it.
+        RootFolder = IO.Path.GetDirectoryName(GetType(Network).Assembly.Location)
         Svr = s
 
         ' Must follow the assignment of Svr, because every LoadList branch writes to fields of
@@ -328,13 +344,15 @@ Public Class Network
     Public Function GetNextDate(ByVal Dy As String, ByVal Hour As String) As DateTime
         Dim d As Int16 = CInt(Dy), h As Int16
         Dim s As String = Hour
-        ' "12PM" adds up to 24 and is folded back to 12. The AM branch takes the number as it
-        ' stands.
+        ' "12PM" adds up to 24 and is folded back to 12; "12AM" is midnight, hour 0. Dy "7" is
+        ' Sunday, which DayOfWeek numbers 0.
+        If d = 7 Then d = 0
         If InStr(s, "PM") > 0 Then
             h = CInt(Replace(s, "PM", "")) + 12
             If h = 24 Then h = 12
         Else
             h = CInt(Replace(s, "AM", ""))
+            If h = 12 Then h = 0
         End If
         Dim dDate As DateTime = Now
         ' The hour must come out between 0 and 23, or this loop never ends; "13PM" gives 25. If
@@ -344,7 +362,8 @@ Public Class Network
             dDate = DateAdd(DateInterval.Hour, 1, dDate)
         End While
         ' Dy "0" skips the weekday search, so the next occurrence of the hour on any day is used.
-        ' Other values are compared with DayOfWeek, where 1 to 6 are Monday to Saturday.
+        ' Other values are compared with DayOfWeek, where 1 to 6 are Monday to Saturday and 0 is
+        ' Sunday.
         If Dy <> "0" Then
             While dDate.DayOfWeek <> d
                 dDate = DateAdd(DateInterval.Day, 1, dDate)

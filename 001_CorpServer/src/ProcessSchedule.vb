@@ -57,12 +57,7 @@ Public Class ProcessSchedule
                     End If
                 Next
             Else
-                For I = 1 To Pform.GroupList.Count
-                    If Group.ToUpper = Pform.GroupList.Item(I).ToUpper Then
-                        IsGroup = True
-                        Exit For
-                    End If
-                Next
+                If Group.ToUpper = Sch.Group.ToUpper Then IsGroup = True
             End If
         End If
     End Function

@@ -18,7 +18,6 @@ Public Class RemotingIni
         Dim myServerChannel As New TcpServerChannel(8088)
         ChannelServices.RegisterChannel(myServerChannel)
 
-        RemotingConfiguration.RegisterWellKnownServiceType(PAssembly.GetType, "CorpServer.RemoteCalls", WellKnownObjectMode.Singleton)
         RemotingServices.Marshal(PluginToLoad, "CorpServer.RemoteCalls")
     End Sub
 

@@ -117,12 +117,13 @@ Public Class SB_saveOptions
         Dim fs As New IO.FileStream(path, IO.FileMode.Create)
         Dim xmlDoc As New Xml.XmlTextWriter(fs, System.Text.Encoding.Unicode)
         OriginalDataSet.WriteXml(xmlDoc)
+        xmlDoc.Flush()
         fs.Close()
     End Sub
 
     Public Sub New()
 
-        myXmlFilename = Mid(Application.ExecutablePath, 1, InStrRev(Application.ExecutablePath, "\") - 1) & "\" & myXmlFilename
+        myXmlFilename = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename)
         If CheckForXMLDoc() = False Then
             CreateXMLDataSet()
             SetOption("NetProbe", "5")

@@ -1,0 +1,4 @@
+Public Class RemoteCalls
+    Inherits Global.Base.Base
+    Public SvrForm As Form1
+End Class
