@@ -1,7 +1,7 @@
 Public Class Communication
     Dim PForm As Form1
     Dim MyListener As SocketProcess
-    Private Const pcPort As Integer = 1200
+    Friend Const pcPort As Integer = 1200
     Public Shared T As Short
     Private Shared CatchD As SocketProcess
 
