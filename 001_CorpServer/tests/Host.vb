@@ -33,8 +33,82 @@ Public Module Host
         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(T, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Waits up to ten seconds for Condition.</summary>
+    Public Sub WaitFor(ByVal Condition As Func(Of Boolean))
+        Dim Until As Date = Now.AddSeconds(10)
+        While Not Condition() And Now < Until
+            Threading.Thread.Sleep(100)
+        End While
+        Assert.True(Condition())
+    End Sub
+
+    ''' <summary>Starts the agent listener (TCP 1200) the way the server's start does.</summary>
+    Public Sub StartListener(ByVal F As Form1)
+        GetType(Form1).GetMethod("StartServer_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
+    End Sub
+
     Public Sub Close(ByVal F As Form1)
+        CType(GetType(Form1).GetField("CommListener", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), SocketProcess).StopServer()
         F.NF.Visible = False
         F.Dispose()
     End Sub
 End Module
+
+''' <summary>A server's RemoteCalls published on a free loopback port, reached as the console does.</summary>
+Public Class Published
+    Implements IDisposable
+    Public ReadOnly Server As Form1
+    Public ReadOnly Manager As Global.Base.Base
+    Private ReadOnly Calls As New RemoteCalls
+    Private ReadOnly Channel As Runtime.Remoting.Channels.Tcp.TcpChannel
+
+    Public Sub New(ByVal F As Form1)
+        Server = F
+        Calls.SvrForm = F
+        Dim Free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Free.Start()
+        Dim Port As Integer = CType(Free.LocalEndpoint, Net.IPEndPoint).Port
+        Free.Stop()
+        Dim Props As New Hashtable From {{"port", Port}, {"bindTo", "127.0.0.1"}, {"name", "test" & Port}}
+        Channel = New Runtime.Remoting.Channels.Tcp.TcpChannel(Props, Nothing, Nothing)
+        Runtime.Remoting.Channels.ChannelServices.RegisterChannel(Channel, False)
+        Runtime.Remoting.RemotingServices.Marshal(Calls, "CorpServer.RemoteCalls")
+        Manager = CType(Activator.GetObject(GetType(Global.Base.Base), "tcp://127.0.0.1:" & Port & "/CorpServer.RemoteCalls"), Global.Base.Base)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Runtime.Remoting.RemotingServices.Disconnect(Calls)
+        Runtime.Remoting.Channels.ChannelServices.UnregisterChannel(Channel)
+        Close(Server)
+    End Sub
+End Class
+
+''' <summary>A stand-in agent process playing one PC on a loopback address.</summary>
+Public Class AgentProcess
+    Implements IDisposable
+    Public ReadOnly Home As String
+    Private ReadOnly P As Diagnostics.Process
+
+    Public Sub New(ByVal IP As String, ByVal MAC As String, ByVal Name As String, Optional ByVal Files As String() = Nothing)
+        Home = Path.Combine(Folder, "agent-" & IP)
+        If Directory.Exists(Home) Then Directory.Delete(Home, True)
+        Directory.CreateDirectory(Path.Combine(Home, "watch"))
+        If Files IsNot Nothing Then
+            For I As Integer = 0 To Files.Length - 1 Step 2
+                File.WriteAllText(Path.Combine(Home, Files(I)), Files(I + 1))
+            Next
+        End If
+        P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(Folder, "TelbelorAgent.exe") & """ " & IP & " " & MAC & " " & Name & " 127.0.0.1 3600") With {.UseShellExecute = False})
+        WaitFor(Function() PC_Query.Exchange(IP, "WHO") <> "UNABLE_TO_CONNECT")
+    End Sub
+
+    Public Function LogText() As String
+        Dim F As String = Path.Combine(Home, "agent.log")
+        Return If(File.Exists(F), File.ReadAllText(F), "")
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not P.HasExited Then P.Kill()
+        P.WaitForExit()
+    End Sub
+End Class
