@@ -166,7 +166,7 @@ Public Class ManagerCalls
     End Sub
     Public Sub RMUser_Action(ByVal stateinfo As Object)
         Try
-            PForm.Manager.UserAction(SendingString, 0, PForm.Token, 0L)
+            PForm.Manager.UserAction(SendingString, 1, PForm.Token, 0L)
         Catch ex As Exception
             Dim C As New CError(PForm)
             C.HandleError(ex.Message, "Remove_User")

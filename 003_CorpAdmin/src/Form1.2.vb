@@ -89,10 +89,9 @@ Partial Public Class Form1
 	Public sortColumn As Integer = -1
 
 	''' <summary>
-	''' Handlers for PK's events are attached only when an object is assigned, so none fire while it
-	''' is Nothing.
+	''' The server's licence, as its SyncData reply carries it.
 	''' </summary>
-	Private WithEvents PK As KObj = Nothing
+	Private PK As KObj
 
 	Private WithEvents MNU As System.Windows.Forms.ContextMenu = New System.Windows.Forms.ContextMenu()
 End Class

@@ -105,7 +105,7 @@ Partial Public Class Form1
         Dim cMon As String
         Dim NoG As Short = 0
         Dim RefreshAgain As String = "Default Group"
-        Dim gCount, Counter, NumMembers, NumMembersinGroup As Long
+        Dim gCount As Integer, Counter, NumMembers, NumMembersinGroup As Long
         Dim eWhat As System.Exception
         ' Exceptions are caught and dropped, so a failure leaves the lists as far as they had been
         ' built.
@@ -269,7 +269,7 @@ Partial Public Class Form1
 
         Next
     End Sub
-    Public Sub GroupRemove_Clicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub GroupRemove_Clicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rmGroup.Click
         If AllGroups.SelectedIndices.Count = 0 Then
             Exit Sub
         End If

@@ -8,7 +8,7 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub AllClients_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub AllClients_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AllClients.MouseUp
         Try
             If e.Button = MouseButtons.Right Then
 
@@ -280,7 +280,7 @@ Partial Public Class Form1
 
             RefreshClientList(1)
 
-            Dim C As Long
+            Dim C As Integer
             For C = 0 To Me.AllGroups.Items.Count - 1
                 If CRgroup = Me.AllGroups.Items(C).Text Then
                     ' When Xall differs from the count in the current group's row, the whole list
@@ -293,7 +293,7 @@ Partial Public Class Form1
             Next
 
 
-            Dim X As Long
+            Dim X As Integer
 
             For X = 0 To Me.AllClients.Items.Count - 1
                 theMac = Me.AllClients.Items(X).Tag
@@ -321,7 +321,7 @@ Partial Public Class Form1
                         inGroup = UCase(CRgroup)
                         If UCase(Me.ClientCol.Item(theMac).group) <> inGroup Then
                             Me.AllClients.Items(X).Remove()
-                            Dim Q As Long
+                            Dim Q As Integer
                             For Q = 0 To Me.AllGroups.Items.Count - 1
                                 If CRgroup = Me.AllGroups.Items(Q).Text Then
                                     Me.AllGroups.Items(Q).SubItems(1).Text = CStr(CDbl(Me.AllGroups.Items(Q).SubItems(1).Text) - 1)
@@ -364,7 +364,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub StatusText(ByVal S As String, ByVal Y As Long, Optional ByVal TM As String = "", Optional ByVal VR As String = "")
+    Private Sub StatusText(ByVal S As String, ByVal Y As Integer, Optional ByVal TM As String = "", Optional ByVal VR As String = "")
 
         If S = "1" Then
             ' Image indexes used across the form: 4 client online, 5 offline, 8 ignored, 12

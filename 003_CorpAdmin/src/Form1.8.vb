@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' active column's header carries a two-character "&gt; " or "&lt; " prefix that marks the
     ''' direction.
     ''' </summary>
-    Private Sub AllClients_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub AllClients_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles AllClients.ColumnClick
         Dim new_sorting_column As ColumnHeader = AllClients.Columns(e.Column)
         Dim sort_order As System.Windows.Forms.SortOrder
         If m_SortingColumn Is Nothing Then
@@ -43,7 +43,7 @@ Partial Public Class Form1
         AllClients.ListViewItemSorter = New ListViewComparer(e.Column, sort_order)
         AllClients.Sort()
     End Sub
-    Private Sub ManPol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ManPol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManPol.Click
         If IPC.SelectedIndices.Count = 0 Then
             MsgBox("Please select a PC to manage.", MsgBoxStyle.Exclamation, "AntiSpyware Manager")
         Else
@@ -57,7 +57,7 @@ Partial Public Class Form1
             End If
         End If
     End Sub
-    Private Sub btn_search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_search.Click
         SearchView.BeginUpdate()
         SearchView.Nodes.Clear()
         Dim counter, options, options2 As Integer
@@ -81,12 +81,12 @@ Partial Public Class Form1
         Next
         SearchView.EndUpdate()
     End Sub
-    Private Sub btn_reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_reset.Click
         tb_search_help.Text = ""
         tb_search_result.Text = ""
         SearchView.Nodes.Clear()
     End Sub
-    Private Sub HelpView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub HelpView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles HelpView.AfterSelect
         Try
             ViewHelp.Clear()
             HelpTopic.Text = ""
@@ -132,7 +132,7 @@ Partial Public Class Form1
             cur_rtb.SelectionFont = New Font(cur_rtb.Font.Name, cur_rtb.Font.Size, FontStyle.Bold)
         End If
     End Sub
-    Private Sub SearchView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub SearchView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles SearchView.AfterSelect
         Try
             tb_search_result.Text = ""
             lbl_search_title.Text = ""
@@ -154,7 +154,7 @@ Partial Public Class Form1
         Catch ex2 As Exception
         End Try
     End Sub
-    Private Sub AllNetworks_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub AllNetworks_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AllNetworks.MouseUp
         Try
             Dim pnt As Point
             If e.Button = MouseButtons.Right Then
@@ -189,7 +189,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub SaveNetOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveNetOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveNetOptions.Click
         ' NetProbe values below 2 are rejected, so 1.5 fails while 2 passes.
         If CDbl(NetProbe.Text) < 2 Then
             MsgBox("Your Network Probe must be Greater than 1 minute", MsgBoxStyle.Exclamation, "Saving Options")
@@ -204,7 +204,7 @@ Partial Public Class Form1
             End If
         End If
     End Sub
-    Private Sub DelNetwork_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DelNetwork_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DelNetwork.Click
         Try
             ' The last remaining network can never be removed.
             If AllNetworks.Items.Count = 1 Then
@@ -238,14 +238,14 @@ Partial Public Class Form1
             MsgBox("Please highlight a network you wish to update.", MsgBoxStyle.Exclamation, "Network Update")
         End Try
     End Sub
-    Private Sub AddMSI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddMSI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddMSI.Click
         Dim msiobj As New MSIobj
         ' Mode 0 with a new MSIobj opens the form for a new package. UpdateMSI_Click passes the
         ' stored object with mode 1.
         Dim frmMSI As New MSI(Me, msiobj, 0)
         frmMSI.Show()
     End Sub
-    Private Sub RMMSI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RMMSI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RMMSI.Click
         Try
             If AllMSI.SelectedIndices.Count = 0 Then
                 MsgBox("Please select an MSI Package to remove.", MsgBoxStyle.Exclamation, "MSI Removal")
@@ -275,7 +275,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub UpdateMSI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateMSI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMSI.Click
         Try
             If AllMSI.SelectedIndices.Count = 0 Then
                 MsgBox("Please select an MSI Package to update.", MsgBoxStyle.Exclamation, "MSI Update")
@@ -294,7 +294,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub ForceProbe_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ForceProbe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ForceProbe.Click
         Try
             If AllNetworks.SelectedIndices.Count > 0 Then
                 Dim probe As New ManagerCalls(Me, AllNetworks.Items(AllNetworks.SelectedIndices(0)).Text, 0)
@@ -309,9 +309,9 @@ Partial Public Class Form1
             MsgBox("Please highlight a network you wish to probe.", MsgBoxStyle.Exclamation, "Network Probe Error")
         End Try
     End Sub
-    Private Sub AllNetworks_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AllNetworks_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllNetworks.SelectedIndexChanged
     End Sub
-    Private Sub C1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C1.CheckedChanged
         ' Columns are added at the end with width 120 and removed by matching header text. In C1
         ' through C8, the add and remove strings must stay identical. RefreshReport runs after
         ' either change.
@@ -328,7 +328,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub C2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C2.CheckedChanged
         If C2.Checked = True Then
             AllReports.Columns.Add("IP Address", 120, System.Windows.Forms.HorizontalAlignment.Left)
         Else
@@ -342,7 +342,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub C3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C3.CheckedChanged
         If C3.Checked = True Then
             AllReports.Columns.Add("MAC Address", 120, System.Windows.Forms.HorizontalAlignment.Left)
         Else
@@ -356,7 +356,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub C4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C4.CheckedChanged
         If C4.Checked = True Then
             AllReports.Columns.Add("Operating System", 120, System.Windows.Forms.HorizontalAlignment.Left)
         Else
@@ -370,7 +370,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub C5_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C5_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C5.CheckedChanged
         If C5.Checked = True Then
             AllReports.Columns.Add("Date Discovered", 120, System.Windows.Forms.HorizontalAlignment.Left)
         Else
@@ -384,7 +384,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub C6_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C6_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C6.CheckedChanged
         If C6.Checked = True Then
             AllReports.Columns.Add("Last Date on Network", 120, System.Windows.Forms.HorizontalAlignment.Left)
         Else
@@ -398,7 +398,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub C7_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C7_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C7.CheckedChanged
         If C7.Checked = True Then
             AllReports.Columns.Add("Hard Drive Space", 120, System.Windows.Forms.HorizontalAlignment.Left)
         Else
@@ -412,7 +412,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub C8_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub C8_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles C8.CheckedChanged
         If C8.Checked = True Then
             AllReports.Columns.Add("RAM", 120, System.Windows.Forms.HorizontalAlignment.Left)
         Else
@@ -426,7 +426,7 @@ Partial Public Class Form1
         End If
         RefreshReport()
     End Sub
-    Private Sub StartSoftSearch_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StartSoftSearch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StartSoftSearch.Click
         Dim SearchSoft As New ManagerCalls(Me, SearchQuery.Text, 0)
         ' The search timer state is reset and started before the worker is queued. Disabling the
         ' button blocks another click while this search is queued.

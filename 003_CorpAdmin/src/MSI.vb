@@ -104,7 +104,7 @@ Public Class MSI
             End If
             Data = Data & MSIs.MSIUser & "-,-" & MSIs.MSIPass
             ' The edit is sent with the name the entry had before editing, not the one just typed.
-            PForm.Manager.MSIAction(Data, 2, MSIO.MSIName, "")
+            PForm.Manager.MSIAction(Data, 2, PForm.Token, MSIO.MSIName)
         Else
             Dim MSICount As Long
             For MSICount = 1 To PForm.MSICol.Count
@@ -137,7 +137,7 @@ Public Class MSI
         ' The list is rebuilt from the collection. Collection indexes start at 1 and list items at
         ' 0, hence MSICount2 - 1.
         PForm.AllMSI.Items.Clear()
-        Dim MSICount2 As Long
+        Dim MSICount2 As Integer
         For MSICount2 = 1 To PForm.MSICol.Count
             PForm.AllMSI.Items.Add(PForm.MSICol.Item(MSICount2).MSIName)
             PForm.AllMSI.Items(MSICount2 - 1).SubItems.Add(PForm.MSICol.Item(MSICount2).MSIurl)

@@ -243,7 +243,7 @@ Public Class Update
 
             PForm.MSICol = New Microsoft.VisualBasic.Collection
             Dim splitter() As String = Split(ret, vbCrLf)
-            Dim Loc As Long
+            Dim Loc As Integer
 
             For Loc = 0 To UBound(splitter) - 1
 
@@ -345,7 +345,7 @@ Public Class Update
 
             PForm.ScheduleList = New System.Collections.ArrayList
             Dim splitter() As String = Split(ret, vbCrLf)
-            Dim Loc As Long
+            Dim Loc As Integer
 
             For Loc = 0 To UBound(splitter) - 1
 

@@ -32,7 +32,7 @@ Public Class rmwait
         ' in the reply, including at its start: "42" becomes "_42", found at 1.
         rv = "_" & rv
         If (rv.IndexOf("42") > 0) Then
-            s = Mid(Application.ExecutablePath, 1, InStrRev(Application.ExecutablePath, "\", , CompareMethod.Binary) - 1) & "\TermClient.exe ""{32183978-F560-4544-BB0C-0EC89244BBA2}"" ""-host=" + IP + ":1666"" -u=" + UCase(PForm.Token)
+            s = IO.Path.Combine(Application.StartupPath, "TermClient.exe") & " ""{32183978-F560-4544-BB0C-0EC89244BBA2}"" ""-host=" + IP + ":1666"" -u=" + UCase(PForm.Token)
 
             XSet = TermClient.Options
             XSet.ShowAddressDialog = False

@@ -39,7 +39,7 @@ namespace RcsClient
         {
             // Cleanup has already run here, so SuppressFinalize stops the GC from running it a
             // second time.
-            Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
 
@@ -203,7 +203,7 @@ namespace RcsClient
 
         public void Dispose()
         {
-            Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
 
@@ -235,7 +235,7 @@ namespace RcsClient
 
         public void Dispose()
         {
-            Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
 
@@ -428,7 +428,7 @@ namespace RcsClient
 
         public void Dispose()
         {
-            Finalize();
+            Cleanup();
             // Suppressing finalization after explicit cleanup keeps the finalizer from touching
             // COM objects that were already released.
             GC.SuppressFinalize(this);
