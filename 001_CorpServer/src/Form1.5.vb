@@ -19,6 +19,20 @@ Partial Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadOptions()
+        NewSyncStamps()
+        LoadLicence()
+        RM = New RemotingIni(Me)
+        StartServer_Click()
+        MNU.MenuItems.Add("About", AddressOf AboutServer_Click)
+        MNU.MenuItems.Add("Stop Server", AddressOf StopServer_Click)
+        NF.ContextMenu = MNU
+        ab1.Text = "Monday to Friday " + vbCrLf + "9 AM to 5PM EST"
+        ab2.Text = "Sample Software Co." + vbCrLf + "100 Sample Street." + vbCrLf + "Springfield, Oh 00000 "
+        ab3.Text = "Sample Software Co." + vbCrLf + "Validated Privacy Statement " + vbCrLf + "For www.samplesoftware.example" + vbCrLf + "License Agreement Version 9.0"
+    End Sub
+
+    ''' <summary>A first change stamp for every list, so that a console's first sync pulls them all.</summary>
+    Public Sub NewSyncStamps()
         Sync.Clients = Crypto.genKey(5)
         Sync.Groups = Crypto.genKey(5)
         Sync.Networks = Crypto.genKey(5)
@@ -29,15 +43,6 @@ Partial Public Class Form1
         Sync.CHAT = Crypto.genKey(5)
         Sync.Schedule = Crypto.genKey(5)
         Sync.LiveFiles = Crypto.genKey(5)
-        LoadLicence()
-        RM = New RemotingIni(Me)
-        StartServer_Click()
-        MNU.MenuItems.Add("About", AddressOf AboutServer_Click)
-        MNU.MenuItems.Add("Stop Server", AddressOf StopServer_Click)
-        NF.ContextMenu = MNU
-        ab1.Text = "Monday to Friday " + vbCrLf + "9 AM to 5PM EST"
-        ab2.Text = "Sample Software Co." + vbCrLf + "100 Sample Street." + vbCrLf + "Springfield, Oh 00000 "
-        ab3.Text = "Sample Software Co." + vbCrLf + "Validated Privacy Statement " + vbCrLf + "For www.samplesoftware.example" + vbCrLf + "License Agreement Version 9.0"
     End Sub
 
     ''' <summary>Copies the probe and update options into AllOptions.</summary>

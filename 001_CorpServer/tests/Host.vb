@@ -25,7 +25,9 @@ Public Module Host
         For I As Integer = 0 To Lists.Length - 1 Step 2
             WriteList(Lists(I), Lists(I + 1))
         Next
-        Return New Form1
+        Dim F As New Form1
+        F.NewSyncStamps()
+        Return F
     End Function
 
     ''' <summary>Raises a timer's Tick as the message loop does.</summary>
@@ -47,6 +49,11 @@ Public Module Host
         GetType(Form1).GetMethod("StartServer_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
     End Sub
 
+    ''' <summary>Clicks a control as a user would, also one on a page not shown.</summary>
+    Public Sub Click(ByVal C As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {EventArgs.Empty})
+    End Sub
+
     Public Sub Close(ByVal F As Form1)
         CType(GetType(Form1).GetField("CommListener", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), SocketProcess).StopServer()
         F.NF.Visible = False
@@ -62,13 +69,16 @@ Public Class Published
     Private ReadOnly Calls As New RemoteCalls
     Private ReadOnly Channel As Runtime.Remoting.Channels.Tcp.TcpChannel
 
-    Public Sub New(ByVal F As Form1)
+    ''' <summary>Port 0 takes a free one; the admin console itself always calls 8088.</summary>
+    Public Sub New(ByVal F As Form1, Optional ByVal Port As Integer = 0)
         Server = F
         Calls.SvrForm = F
-        Dim Free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        Free.Start()
-        Dim Port As Integer = CType(Free.LocalEndpoint, Net.IPEndPoint).Port
-        Free.Stop()
+        If Port = 0 Then
+            Dim Free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            Free.Start()
+            Port = CType(Free.LocalEndpoint, Net.IPEndPoint).Port
+            Free.Stop()
+        End If
         Dim Props As New Hashtable From {{"port", Port}, {"bindTo", "127.0.0.1"}, {"name", "test" & Port}}
         Channel = New Runtime.Remoting.Channels.Tcp.TcpChannel(Props, Nothing, Nothing)
         Runtime.Remoting.Channels.ChannelServices.RegisterChannel(Channel, False)

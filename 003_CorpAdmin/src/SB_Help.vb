@@ -408,7 +408,7 @@ Public Class SB_Help
         'Create a dataSet and fill it with the existing XML doc
         OriginalDataSet = New DataSet("SB_HelpOptions")
         'Define a file stream to open the XML file
-        Dim fs As FileStream = New FileStream(IO.Path.Combine(Application.StartupPath, myXmlFilename), FileMode.Open)
+        Dim fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_Help).Assembly.Location), myXmlFilename), FileMode.Open)
         Dim xmlTRead As XmlTextReader = New XmlTextReader(fs)
 
         OriginalDataSet.ReadXml(xmlTRead)
@@ -473,7 +473,7 @@ Public Class SB_Help
         'Pre:   Accepts the XML data set and saves it
         'Post:  Will overwrite the XML file with the dataset contents.
         '***********************************************************************
-        Dim fs As FileStream = New FileStream(IO.Path.Combine(Application.StartupPath, myXmlFilename), FileMode.Create) 'name of file can be xxx.xml
+        Dim fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_Help).Assembly.Location), myXmlFilename), FileMode.Create) 'name of file can be xxx.xml
         Dim Xmlwriter As New XmlTextWriter(fs, System.Text.Encoding.Unicode)
         OriginalDataSet.WriteXml(Xmlwriter)
         Xmlwriter.Flush()
