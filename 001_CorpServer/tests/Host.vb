@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports System.Windows.Forms
+Imports System.Collections.Generic
 Imports CorpServer
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -90,6 +91,35 @@ Public Class Published
         Runtime.Remoting.RemotingServices.Disconnect(Calls)
         Runtime.Remoting.Channels.ChannelServices.UnregisterChannel(Channel)
         Close(Server)
+    End Sub
+End Class
+
+''' <summary>
+''' Answers every message box the program shows while it lives, as a user would, and keeps
+''' their texts.
+''' </summary>
+Public Class Dialogs
+    Implements IDisposable
+    Public ReadOnly Shown As New List(Of String)
+    Private ReadOnly Answer As DialogResult
+
+    Public Sub New(Optional ByVal Answer As DialogResult = DialogResult.OK)
+        Me.Answer = Answer
+        AddHandler Application.Idle, AddressOf Idle
+    End Sub
+
+    Private Sub Idle(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If F.GetType().Name = "MessageBoxForm" Then
+                Shown.Add(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
+                F.DialogResult = Answer
+                F.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.Idle, AddressOf Idle
     End Sub
 End Class
 

@@ -503,7 +503,7 @@ Partial Public Class Form1
                 Dim iInfo As New ProcessStartInfo
                 ' The console folder is the executable's folder with the server folder name
                 ' replaced, e.g. "...\Apps\<server folder>" becomes "...\Apps\<console folder>\".
-                iInfo.WorkingDirectory = Replace(Mid(Application.ExecutablePath, 1, InStrRev(Application.ExecutablePath, "\", , CompareMethod.Binary) - 1), "TELBELOR Corporate Server", "TELBELOR Admin Console") & "\"
+                iInfo.WorkingDirectory = Replace(IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location), "TELBELOR Corporate Server", "TELBELOR Admin Console") & "\"
                 iInfo.FileName = "corp_admin.exe"
                 Process.Start(iInfo)
             Else
@@ -534,10 +534,10 @@ Partial Public Class Form1
         'Objective is to span through the listview values (for the network and user lists) 
         'and put them in a file that can later be deserialied into an object
         'The object can be iterated through to return the values or add new ones to the list
-        Dim i As Long = 0
+        Dim i As Integer = 0
         Dim D As String() 'I never liked the D array
         Dim X As XmlTextWriter
-        RootFolder = Mid(Application.ExecutablePath, 1, InStrRev(Application.ExecutablePath, "\", , CompareMethod.Binary) - 1)
+        RootFolder = IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location)
         If NetOrClient = 1 Then
             X = New XmlTextWriter(RootFolder + "\" + "NetworkList.xml", System.Text.Encoding.UTF8)
         ElseIf NetOrClient = 3 Then

@@ -126,8 +126,8 @@ ENDIT:
                 'Standard Key 10%
                 If S = "" And E = "" Then
                     Date1 = CStr(DateAdd(DateInterval.Month, 1, DateTime.Parse(CStr(Now), MyC)))
-                    S = Month(Now) & "-" & Day(Now) & "-" & Year(Now)
-                    E = Month(CDate(Date1)) & "-" & Day(CDate(Date1)) & "-" & Year(CDate(Date1))
+                    S = Month(Now) & "-" & DateAndTime.Day(Now) & "-" & Year(Now)
+                    E = Month(CDate(Date1)) & "-" & DateAndTime.Day(CDate(Date1)) & "-" & Year(CDate(Date1))
 
                 End If
                 IV = (Mid(U, 1, 8))
@@ -141,8 +141,8 @@ ENDIT:
                 'Encrypted Key (customizable)
                 If S = "" And E = "" Then
                     Date2 = CStr(DateAdd(DateInterval.Year, 1, DateTime.Parse(CStr(Now), MyC)))
-                    S = Month(Now) & "-" & Day(Now) & "-" & Year(Now)
-                    E = Month(CDate(Date2)) & "-" & Day(CDate(Date2)) & "-" & Year(CDate(Date2))
+                    S = Month(Now) & "-" & DateAndTime.Day(Now) & "-" & Year(Now)
+                    E = Month(CDate(Date2)) & "-" & DateAndTime.Day(CDate(Date2)) & "-" & Year(CDate(Date2))
                 End If
                 IV = (Mid(U, 1, 8))
                 Do Until Len(IV) = 8
@@ -152,8 +152,8 @@ ENDIT:
                 ET = CR.EncryptToBase64String(T1, IV)
 
             Case 2
-                S = Month(CDate(S)) & "-" & Day(CDate(S)) & "-" & Year(CDate(S))
-                E = Month(CDate(E)) & "-" & Day(CDate(E)) & "-" & Year(CDate(E))
+                S = Month(CDate(S)) & "-" & DateAndTime.Day(CDate(S)) & "-" & Year(CDate(S))
+                E = Month(CDate(E)) & "-" & DateAndTime.Day(CDate(E)) & "-" & Year(CDate(E))
 
 
                 IV = (Mid(U, 1, 8))
@@ -350,6 +350,7 @@ ENDIT:
             getString = ER
         Catch ex As Exception
             ER(0) = "BADKEY"
+            getString = ER
         End Try
 
     End Function

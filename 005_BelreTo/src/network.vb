@@ -31,7 +31,7 @@ Public Class network
                 MsgBox("Your starting range cannot be greater than your ending range.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Network Manager")
                 Return
             Else
-                Dim a As Long
+                Dim a As Integer
                 For a = 0 To PForm.AllNetworks.Items.Count - 1
                     ' Names match regardless of case, but surrounding spaces still count.
                     If UCase(NetName.Text) = UCase(PForm.AllNetworks.Items(a).Text) Then
