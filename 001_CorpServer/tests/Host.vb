@@ -55,6 +55,16 @@ Public Module Host
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Runs a form's menu handler Name as its menu item does.</summary>
+    Public Sub Choose(ByVal F As Form, ByVal Name As String, Optional ByVal Item As String = "")
+        F.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(F, {New MenuItem(Item), EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The last open form of type T.</summary>
+    Public Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).Last()
+    End Function
+
     Public Sub Close(ByVal F As Form1)
         CType(GetType(Form1).GetField("CommListener", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), SocketProcess).StopServer()
         F.NF.Visible = False
@@ -101,6 +111,7 @@ End Class
 Public Class Dialogs
     Implements IDisposable
     Public ReadOnly Shown As New List(Of String)
+    Public ReadOnly Typed As New Queue(Of String)
     Private ReadOnly Answer As DialogResult
 
     Public Sub New(Optional ByVal Answer As DialogResult = DialogResult.OK)
@@ -114,6 +125,10 @@ Public Class Dialogs
                 Shown.Add(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
                 F.DialogResult = Answer
                 F.Close()
+            ElseIf F.GetType() Is GetType(Form) And F.Modal And Typed.Count > 0 Then
+                ' An InputBox: its text box takes the next typed answer, then OK.
+                F.Controls.OfType(Of TextBox).First().Text = Typed.Dequeue()
+                F.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
             End If
         Next
     End Sub

@@ -119,13 +119,11 @@ Public Class PCInfo
                         If UBound(SI) < 1 Then
                             Exit For
                         Else
-                            IECOM.Items.Add("ToolBar").ImageIndex = 1
-                            ' Toolbar rows are addressed at l + j, so j must still hold the number
-                            ' of BHO rows left by the IEBHOS loop. The IEBHOS line must come
-                            ' before TOOLBR.
-                            IECOM.Items.Item(l + j).SubItems.Add(SI(0))
-                            IECOM.Items.Item(l + j).SubItems.Add(SI(1))
-                            IECOM.Items.Item(l + j).SubItems.Add("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Toolbar\WebBrowser\")
+                            Dim Row As ListViewItem = IECOM.Items.Add("ToolBar")
+                            Row.ImageIndex = 1
+                            Row.SubItems.Add(SI(0))
+                            Row.SubItems.Add(SI(1))
+                            Row.SubItems.Add("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Toolbar\WebBrowser\")
                         End If
                     Next
                 ElseIf test = "RUNAPP:" Then 'used

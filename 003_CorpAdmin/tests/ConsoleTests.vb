@@ -20,6 +20,7 @@ Public Class ConsoleTests
 
     ''' <summary>Two SyncData ticks: one asks the server, the next reads its reply.</summary>
     Public Shared Sub Sync(ByVal C As Console)
+        WaitFor(Function() C.DataSyncTime = 0)
         Tick(C.SyncData)
         WaitFor(Function() C.DataSyncTime = 0)
         Tick(C.SyncData)
