@@ -282,6 +282,7 @@ Public Module Program
             End If
             Dim Size As Drawing.Rectangle = Windows.Forms.Screen.PrimaryScreen.Bounds
             W.WriteLine("OK?" & Size.Width & "?" & Size.Height)
+            Log("CONNECTED " & CType(C.Client.LocalEndPoint, IPEndPoint).Port)
             Do
                 Dim Line As String = R.ReadLine()
                 If Line Is Nothing OrElse Line = "BYE" Then Exit Do
