@@ -9,7 +9,7 @@ Imports Console = Corp_Admin.Form1
 Public Class ConsoleActionTests
     Private Const MAC As String = "00-11-22-33-44-02"
 
-    Private Shared Function LogIn() As Console
+    Public Shared Function LogIn() As Console
         Dim C = ConsoleTests.NewConsole()
         C.CheckLogin.PerformClick()
         ' The tests tick the sync timers themselves, so that no refresh moves a selection.

@@ -20,13 +20,8 @@ Public Class RemoteControlTests
         Using P As New Published(Server, 8088), D As New Dialogs, A As New AgentProcess("127.0.0.2", MAC, "PC-TWO")
             Server.ForceProbe("Loopback")
             WaitFor(Function() Server.ClientList.Count = 1)
-            Dim C = ConsoleTests.NewConsole()
+            Dim C = ConsoleActionTests.LogIn()
             Try
-                C.CheckLogin.PerformClick()
-                C.SyncData.Enabled = False
-                C.SyncAdmin.Enabled = False
-                C.ChatTimer.Enabled = False
-                ConsoleTests.Sync(C)
                 C.AllClients.Items(0).Selected = True
                 Choose(C, "GetControl")
                 Dim Remote = Opened(Of Corp_Admin.rmwait)()

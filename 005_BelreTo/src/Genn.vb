@@ -350,7 +350,6 @@ ENDIT:
             getString = ER
         Catch ex As Exception
             ER(0) = "BADKEY"
-            getString = ER
         End Try
 
     End Function

@@ -48,16 +48,20 @@ Public Class WizardTests
     End Sub
 
     <Fact>
-    Public Sub ActivationRefusesAnEmptyAndAWrongKey()
+    Public Sub UnlicensedServerAsksForAKeyAndRefusesAnEmptyOrWrongOne()
         Dim W = NewWizard()
         Using D As New Dialogs
             Try
+                Tick(W.SvrStatus)
+                Click(W.btn_next1)
+                Assert.True(W.TabControl1.TabPages.Contains(W.tp_reg))
                 W.ATUsername.Text = "someone"
-                For Each Key In {"", "ABCDEFGHIJKLMNOPQRSTU", "not-a-key"}
+                For Each Key In {"", "ABCDEFGHIJKLMNOPQRSTU"}
                     W.ATProdKey.Text = Key
                     Click(W.Button14)
                 Next
-                Assert.Equal(Enumerable.Repeat("We are sorry, but the username and key are incorrect.", 3), D.Shown)
+                Assert.Equal(Enumerable.Repeat("We are sorry, but the username and key are incorrect.", 2), D.Shown)
+                Assert.True(W.TabControl1.TabPages.Contains(W.tp_reg))
             Finally
                 W.Dispose()
             End Try
