@@ -63,6 +63,19 @@ Partial Public Class Form1
         ChatTimer.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' The toolbar over the tab strip: tb1..tb8 open the pages in their order, tb9 logs out.
+    ''' </summary>
+    Private Sub Toolbar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tb1.Click, tb2.Click, tb3.Click, tb4.Click, tb5.Click, tb6.Click, tb7.Click, tb8.Click, tb9.Click
+        If Manager Is Nothing Then Exit Sub
+        Dim Page As Integer = CInt(Mid(sender.Name, 3)) - 1
+        If Page = 8 Then
+            LogOut_Now()
+        ElseIf Page < TabControl1.TabCount Then
+            TabControl1.SelectedIndex = Page
+        End If
+    End Sub
+
     Private Sub Password_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Password.TextChanged
         LoginErr.Text = ""
     End Sub
