@@ -503,8 +503,8 @@ Partial Public Class Form1
                 Dim iInfo As New ProcessStartInfo
                 ' The console folder is the executable's folder with the server folder name
                 ' replaced, e.g. "...\Apps\<server folder>" becomes "...\Apps\<console folder>\".
-                iInfo.WorkingDirectory = Replace(IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location), "TELBELOR Corporate Server", "TELBELOR Admin Console") & "\"
-                iInfo.FileName = "corp_admin.exe"
+                iInfo.WorkingDirectory = Replace(IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location), "TELBELOR Corporate Server", "TELBELOR Admin Console") & IO.Path.DirectorySeparatorChar
+                iInfo.FileName = IO.Path.Combine(iInfo.WorkingDirectory, "corp_admin.exe")
                 Process.Start(iInfo)
             Else
                 If MsgBox("Would you like to start the TELBELOR Corporate Server?", MsgBoxStyle.YesNo, "Start Corporate Server") = MsgBoxResult.Yes Then
