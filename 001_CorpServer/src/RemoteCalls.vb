@@ -26,11 +26,16 @@ Public Class RemoteCalls
         Return Nothing
     End Function
 
-    Private Function IPOf(ByVal MAC As String) As String
+    Private Function ClientOf(ByVal MAC As String) As CL
         For Each C As CL In SvrForm.ClientList.ToArray()
-            If C.MAC.ToUpper = MAC.ToUpper Then Return C.IPAddress
+            If C.MAC.ToUpper = MAC.ToUpper Then Return C
         Next
-        Return ""
+        Return Nothing
+    End Function
+
+    Private Function IPOf(ByVal MAC As String) As String
+        Dim C As CL = ClientOf(MAC)
+        Return If(C Is Nothing, "", C.IPAddress)
     End Function
 
     Private Sub EndSession(ByVal SessionToken As String, ByVal Why As String)
@@ -64,8 +69,8 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Sub Logout(ByVal Token As String)
-        If Session(Token) Is Nothing Then Exit Sub
-        EndSession(Session(Token).Token, "LOGOUT")
+        Dim S As UserSession = Session(Token)
+        If S IsNot Nothing Then EndSession(S.Token, "LOGOUT")
     End Sub
 
     Public Overrides Sub KickUser(ByVal Token As String, ByVal SessionToken As String)
@@ -199,9 +204,8 @@ Public Class RemoteCalls
         C.Infections = ""
         C.User = ""
         C.ClientTalk = "GETCUR"
-        For Each Old As CL In SvrForm.ClientList.ToArray()
-            If Old.MAC.ToUpper = C.MAC.ToUpper Then C.Version = Old.Version
-        Next
+        Dim Old As CL = ClientOf(C.MAC)
+        If Old IsNot Nothing Then C.Version = Old.Version
         SvrForm.ManageClientListCollection(C, Action)
     End Sub
 

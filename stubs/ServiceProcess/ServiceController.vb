@@ -31,6 +31,11 @@ Namespace System.ServiceProcess
             If Program Is Nothing Then Throw New InvalidOperationException("Service " & Name & " was not found on this computer.")
         End Sub
 
+        Private Sub New(ByVal Service As XmlNode)
+            Name = Service("DisplayName").InnerText
+            Program = Path.Combine(Folder, Service("Path").InnerText)
+        End Sub
+
         Private Shared Function Settings() As XmlNodeList
             Dim Doc As New XmlDocument
             If File.Exists(Path.Combine(Folder, "Services.xml")) Then Doc.Load(Path.Combine(Folder, "Services.xml")) Else Doc.LoadXml("<Services/>")
@@ -40,7 +45,7 @@ Namespace System.ServiceProcess
         Public Shared Function GetServices() As ServiceController()
             Dim List As New Collections.Generic.List(Of ServiceController)
             For Each S As XmlNode In Settings()
-                List.Add(New ServiceController(S("DisplayName").InnerText))
+                List.Add(New ServiceController(S))
             Next
             Return List.ToArray()
         End Function
