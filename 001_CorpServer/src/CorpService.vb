@@ -93,13 +93,11 @@ Public Class CorpService
     ' OnStop: Put your termination code here
     Protected Overrides Sub OnStop()
         PF.ForceClose = 1
-        PF.NF.Visible = False
         PF.Invoke(New MethodInvoker(AddressOf PF.Close))
     End Sub
 
     Protected Overrides Sub OnShutdown()
         PF.ForceClose = 1
-        PF.NF.Visible = False
         PF.Invoke(New MethodInvoker(AddressOf PF.Close))
     End Sub
 End Class

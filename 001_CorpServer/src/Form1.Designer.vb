@@ -138,11 +138,11 @@ Partial Public Class Form1
         Me.MonitoredNetworks.Text = "0"
         Me.Label3.Location = New System.Drawing.Point(16, 112)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(360, 16)
+        Me.Label3.Size = New System.Drawing.Size(448, 16)
         Me.Label3.Text = "The server runs as a service; closing this window keeps it running."
         Me.Label4.Location = New System.Drawing.Point(16, 136)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(360, 16)
+        Me.Label4.Size = New System.Drawing.Size(448, 16)
         Me.Label4.Text = "Stop the service here, from the tray menu or the configuration wizard."
         Me.StopServer.Location = New System.Drawing.Point(16, 168)
         Me.StopServer.Name = "StopServer"

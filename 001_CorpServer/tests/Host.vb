@@ -45,6 +45,17 @@ Public Module Host
         Assert.True(Condition())
     End Sub
 
+    ''' <summary>Whether something answers on a loopback TCP port.</summary>
+    Public Function Listening(ByVal Port As Integer) As Boolean
+        Try
+            Using C As New Net.Sockets.TcpClient("127.0.0.1", Port)
+                Return True
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
     ''' <summary>Starts the agent listener (TCP 1200) the way the server's start does.</summary>
     Public Sub StartListener(ByVal F As Form1)
         GetType(Form1).GetMethod("StartServer_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)

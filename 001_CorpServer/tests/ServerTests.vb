@@ -109,4 +109,24 @@ Public Class ServerTests
             Close(F)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub StopServerEndsTheServiceWhichSavesItsLists()
+        Dim F = NewServer()
+        Dim Service As New System.ServiceProcess.ServiceController("TELBELOR Corporate Server")
+        Try
+            Service.Start()
+            ' The service hears its stop signal once it has started, when it listens for consoles.
+            WaitFor(Function() Listening(8088))
+            Runtime.Remoting.Channels.ChannelServices.RegisterChannel(New Runtime.Remoting.Channels.Tcp.TcpClientChannel(), False)
+            Dim M = CType(Activator.GetObject(GetType(Global.Base.Base), "tcp://127.0.0.1:8088/CorpServer.RemoteCalls"), Global.Base.Base)
+            M.GroupAction("Sales", 0, M.Login("Admin", "Admin", "127.0.0.1"), "")
+            Click(F.StopServer)
+            WaitFor(Function() Service.Status = System.ServiceProcess.ServiceControllerStatus.Stopped)
+            Assert.Contains("<GroupName>Sales</GroupName>", File.ReadAllText(Path.Combine(Folder, "GroupList.xml")))
+        Finally
+            Service.Stop()
+            Close(F)
+        End Try
+    End Sub
 End Class

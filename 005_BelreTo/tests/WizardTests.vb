@@ -14,35 +14,27 @@ Public Class WizardTests
         Return W
     End Function
 
-    Private Shared Function Listening(ByVal Port As Integer) As Boolean
-        Try
-            Using C As New Net.Sockets.TcpClient("127.0.0.1", Port)
-                Return True
-            End Using
-        Catch ex As Exception
-            Return False
-        End Try
+    ''' <summary>What Step 1 says of the service after its timer's check.</summary>
+    Private Shared Function Shown(ByVal W As Wizard) As String
+        Tick(W.SvrStatus)
+        Return W.Svr.Text
     End Function
 
     <Fact>
     Public Sub ServiceStartsAndStopsThroughTheStandIn()
         Dim W = NewWizard()
-        Dim Service As New System.ServiceProcess.ServiceController("TELBELOR Corporate Server")
+        Const Running As String = "TELBELOR Corporate Server is Installed and running"
+        Const Stopped As String = "TELBELOR Corporate Server is Installed but is not running"
         Try
-            Tick(W.SvrStatus)
-            Assert.Equal("TELBELOR Corporate Server is Installed but is not running", W.Svr.Text)
+            Assert.Equal(Stopped, Shown(W))
             Click(W.btn_start)
-            WaitFor(Function() Service.Status = System.ServiceProcess.ServiceControllerStatus.Running)
-            Tick(W.SvrStatus)
-            Assert.Equal("TELBELOR Corporate Server is Installed and running", W.Svr.Text)
+            WaitFor(Function() Shown(W) = Running)
             ' The service hears its stop signal once it has started, when it listens for consoles.
             WaitFor(Function() Listening(8088))
             Click(W.btn_stop)
-            WaitFor(Function() Service.Status = System.ServiceProcess.ServiceControllerStatus.Stopped)
-            Tick(W.SvrStatus)
-            Assert.Equal("TELBELOR Corporate Server is Installed but is not running", W.Svr.Text)
+            WaitFor(Function() Shown(W) = Stopped)
         Finally
-            Service.Stop()
+            Click(W.btn_stop)
             W.Dispose()
         End Try
     End Sub
