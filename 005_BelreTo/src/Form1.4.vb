@@ -467,7 +467,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub LinkLabel10_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel10.LinkClicked
-        Process.Start("http://support.microsoft.com/default.aspx?scid=kb;en-us;302430")
+        OpenAddress("http://support.microsoft.com/default.aspx?scid=kb;en-us;302430")
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -631,12 +631,20 @@ Partial Public Class Form1
         ShowCorrectPage(0)
     End Sub
     
+    ''' <summary>
+    ''' Opens a web address in the browser. Mono's Process.Start does not hand an address to the
+    ''' desktop, so there the desktop's opener xdg-open gets it.
+    ''' </summary>
+    Private Sub OpenAddress(ByVal Address As String)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Process.Start(Address) Else Process.Start("xdg-open", Address)
+    End Sub
+
     Private Sub FProdKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FProdKey.Click
-        Process.Start("http://www.vendor.example/support/login.asp?destination_pg=index.asp&dir=lic")
+        OpenAddress("http://www.vendor.example/support/login.asp?destination_pg=index.asp&dir=lic")
     End Sub
 
     Private Sub FUsername_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FUsername.Click
-        Process.Start("http://www.vendor.example/lostusername.asp")
+        OpenAddress("http://www.vendor.example/lostusername.asp")
     End Sub
 
     ''' <summary>
@@ -693,8 +701,8 @@ Partial Public Class Form1
                 Dim vKeyRet() As String
                 vKeyRet = Y.GetKey(U, L)
                 ' The old format needs at least four fields, with the first parsing as a date,
-                ' before the key is accepted.
-                If UBound(vKeyRet) < 3 Then
+                ' before the key is accepted; GetKey returns Nothing for a key it cannot read.
+                If vKeyRet Is Nothing OrElse UBound(vKeyRet) < 3 Then
                     Return "BADKEY"
                 Else
                     'PAST FIRST CHECK

@@ -48,16 +48,36 @@ Public Class WizardTests
                 Click(W.btn_next1)
                 Assert.True(W.TabControl1.TabPages.Contains(W.tp_reg))
                 W.ATUsername.Text = "someone"
-                For Each Key In {"", "ABCDEFGHIJKLMNOPQRSTU"}
+                For Each Key In {"", "ABCDEFGHIJKLMNOPQRSTU", "Z9Y8X7W6V5"}
                     W.ATProdKey.Text = Key
                     Click(W.Button14)
                 Next
-                Assert.Equal(Enumerable.Repeat("We are sorry, but the username and key are incorrect.", 2), D.Shown)
+                Assert.Equal(Enumerable.Repeat("We are sorry, but the username and key are incorrect.", 3), D.Shown)
                 Assert.True(W.TabControl1.TabPages.Contains(W.tp_reg))
             Finally
                 W.Dispose()
             End Try
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProductKeyLinkHandsItsAddressToTheDesktopOpener()
+        Dim Bin As String = Path.Combine(Folder, "opener")
+        Directory.CreateDirectory(Bin)
+        File.WriteAllText(Path.Combine(Bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Path.Combine(Bin, "opened") & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(Bin, "xdg-open") & """").WaitForExit()
+        Dim OldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Bin & ":" & OldPath)
+        Dim W = NewWizard()
+        Try
+            Click(W.FProdKey)
+            WaitFor(Function() File.Exists(Path.Combine(Bin, "opened")))
+            Assert.Equal("http://www.vendor.example/support/login.asp?destination_pg=index.asp&dir=lic", File.ReadAllText(Path.Combine(Bin, "opened")).Trim())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", OldPath)
+            W.Dispose()
+            Directory.Delete(Bin, True)
+        End Try
     End Sub
 
     <Fact>
