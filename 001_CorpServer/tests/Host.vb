@@ -71,6 +71,17 @@ Public Module Host
         F.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(F, {New MenuItem(Item), EventArgs.Empty})
     End Sub
 
+    ''' <summary>Whether a control of a form lies inside the form's client area, as laid out.</summary>
+    Public Function Inside(ByVal F As Form, ByVal C As Control) As Boolean
+        Dim R As Drawing.Rectangle = C.Bounds
+        Dim P As Control = C.Parent
+        While P IsNot F
+            R.Offset(P.Location)
+            P = P.Parent
+        End While
+        Return F.ClientRectangle.Contains(R)
+    End Function
+
     ''' <summary>The last open form of type T.</summary>
     Public Function Opened(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).Last()

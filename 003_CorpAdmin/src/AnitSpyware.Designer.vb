@@ -555,6 +555,7 @@ Partial Class AnitSpyware
         'AnitSpyware
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.ClientSize = New System.Drawing.Size(616, 565)
         Me.Controls.Add(Me.Label8)
         Me.Controls.Add(Me.StopScan)

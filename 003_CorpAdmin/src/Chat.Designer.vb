@@ -184,6 +184,7 @@ Partial Class Chat
         'Chat
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.ClientSize = New System.Drawing.Size(536, 301)
         Me.Controls.Add(Me.Snd)
         Me.Controls.Add(Me.Msg)

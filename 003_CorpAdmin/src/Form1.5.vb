@@ -132,6 +132,7 @@ Partial Public Class Form1
         TabControl1.Anchor = (CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles))
+        TabControl1.Size = New System.Drawing.Size(901, 568)
         TabControl1.Controls.Add(t1)
         TabControl1.Controls.Add(t6)
         TabControl1.Controls.Add(t2)
@@ -147,7 +148,6 @@ Partial Public Class Form1
         TabControl1.Name = "TabControl1"
         TabControl1.RightToLeft = System.Windows.Forms.RightToLeft.No
         TabControl1.SelectedIndex = 0
-        TabControl1.Size = New System.Drawing.Size(901, 568)
         TabControl1.TabIndex = 2
         t4.Controls.Add(H5)
         t4.Controls.Add(Label53)
@@ -582,6 +582,7 @@ Partial Public Class Form1
         tb9.TabIndex = 41
         tb9.TabStop = False
         AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        AutoScale = False
         ClientSize = New System.Drawing.Size(896, 605)
         Controls.Add(Activate)
         Controls.Add(warnmsg)

@@ -188,6 +188,7 @@ Partial Class MSI
         'MSI
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.ClientSize = New System.Drawing.Size(408, 309)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label3)

@@ -177,6 +177,7 @@ Partial Class NewNetwork
         'NewNetwork
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.ClientSize = New System.Drawing.Size(386, 287)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label3)

@@ -635,7 +635,7 @@ Partial Class PCInfo
         Me.p3.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.p3.Location = New System.Drawing.Point(448, 80)
         Me.p3.Name = "p3"
-        Me.p3.Size = New System.Drawing.Size(280, 16)
+        Me.p3.Size = New System.Drawing.Size(232, 18)
         Me.p3.TabIndex = 71
         Me.p3.Text = "No Data"
         '
@@ -646,7 +646,7 @@ Partial Class PCInfo
         Me.p2.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.p2.Location = New System.Drawing.Point(448, 56)
         Me.p2.Name = "p2"
-        Me.p2.Size = New System.Drawing.Size(280, 16)
+        Me.p2.Size = New System.Drawing.Size(232, 18)
         Me.p2.TabIndex = 70
         Me.p2.Text = "No Data"
         '
@@ -657,7 +657,7 @@ Partial Class PCInfo
         Me.p1.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.p1.Location = New System.Drawing.Point(448, 32)
         Me.p1.Name = "p1"
-        Me.p1.Size = New System.Drawing.Size(280, 16)
+        Me.p1.Size = New System.Drawing.Size(232, 18)
         Me.p1.TabIndex = 69
         Me.p1.Text = "No Data"
         '
@@ -668,7 +668,7 @@ Partial Class PCInfo
         Me.Label25.ForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.Label25.Location = New System.Drawing.Point(312, 80)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(128, 16)
+        Me.Label25.Size = New System.Drawing.Size(128, 18)
         Me.Label25.TabIndex = 68
         Me.Label25.Text = "Processor Speed:"
         '
@@ -679,7 +679,7 @@ Partial Class PCInfo
         Me.Label24.ForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.Label24.Location = New System.Drawing.Point(328, 56)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(104, 16)
+        Me.Label24.Size = New System.Drawing.Size(104, 18)
         Me.Label24.TabIndex = 67
         Me.Label24.Text = "Processor Info:"
         '
@@ -690,7 +690,7 @@ Partial Class PCInfo
         Me.Label23.ForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.Label23.Location = New System.Drawing.Point(304, 32)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(128, 16)
+        Me.Label23.Size = New System.Drawing.Size(128, 18)
         Me.Label23.TabIndex = 66
         Me.Label23.Text = "Processor Vendor:"
         '
@@ -748,7 +748,7 @@ Partial Class PCInfo
         Me.Label8.ForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.Label8.Location = New System.Drawing.Point(8, 8)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(220, 16)
+        Me.Label8.Size = New System.Drawing.Size(220, 18)
         Me.Label8.TabIndex = 62
         Me.Label8.Text = "Hard Drive Status"
         '
@@ -759,7 +759,7 @@ Partial Class PCInfo
         Me.Label7.ForeColor = System.Drawing.SystemColors.ControlDarkDark
         Me.Label7.Location = New System.Drawing.Point(272, 8)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(176, 16)
+        Me.Label7.Size = New System.Drawing.Size(176, 18)
         Me.Label7.TabIndex = 61
         Me.Label7.Text = "System Memory Status:"
         '
@@ -770,7 +770,7 @@ Partial Class PCInfo
         Me.RAMUSE.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.RAMUSE.Location = New System.Drawing.Point(448, 8)
         Me.RAMUSE.Name = "RAMUSE"
-        Me.RAMUSE.Size = New System.Drawing.Size(280, 16)
+        Me.RAMUSE.Size = New System.Drawing.Size(232, 18)
         Me.RAMUSE.TabIndex = 63
         Me.RAMUSE.Text = "No Data"
         '
@@ -1001,6 +1001,7 @@ Partial Class PCInfo
         'PCInfo
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(198, Byte), Integer), CType(CType(194, Byte), Integer), CType(CType(174, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(696, 445)
         Me.Controls.Add(Me.NoDataPanel)

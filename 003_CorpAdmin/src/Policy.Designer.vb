@@ -352,6 +352,7 @@ Partial Class Policy
         'Policy
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.BackColor = System.Drawing.Color.LightGray
         Me.ClientSize = New System.Drawing.Size(624, 429)
         Me.Controls.Add(Me.GroupBox3)

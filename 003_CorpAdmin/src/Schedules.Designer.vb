@@ -420,6 +420,7 @@ Partial Class Schedules
         'Schedules
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.ClientSize = New System.Drawing.Size(624, 458)
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.Label17)

@@ -191,6 +191,7 @@ Partial Class User_Win
         'User_Win
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.ClientSize = New System.Drawing.Size(368, 325)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.PictureBox1)

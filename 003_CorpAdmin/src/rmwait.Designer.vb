@@ -130,6 +130,7 @@ Partial Class rmwait
         'rmwait
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.ClientSize = New System.Drawing.Size(680, 357)
         Me.Controls.Add(Me.b1_2)
         Me.Controls.Add(Me.b1_1)

@@ -98,4 +98,23 @@ Public Class ConsoleTests
             C.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub PageControlsLieInsideTheWindow()
+        Using P As New Published(NewServer(), 8088)
+            Dim C = NewConsole()
+            Try
+                C.CheckLogin.PerformClick()
+                For Each Page As TabPage In C.TabControl1.TabPages
+                    C.TabControl1.SelectedTab = Page
+                    Application.DoEvents()
+                Next
+                For Each Ctl As Control In {C.newgroup, C.rmGroup, C.AllGroups, C.AllClients, C.DelNetwork, C.SaveNetOptions, C.RMSchedule}
+                    Assert.True(Inside(C, Ctl), Ctl.Name)
+                Next
+            Finally
+                C.Dispose()
+            End Try
+        End Using
+    End Sub
 End Class

@@ -1462,6 +1462,7 @@ Partial Public Class Form1
         'Form1
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ClientSize = New System.Drawing.Size(742, 421)
         Me.Controls.Add(Me.Label2)

@@ -353,6 +353,7 @@ Partial Class Form2
         'Form2
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(87, Byte), Integer), CType(CType(112, Byte), Integer), CType(CType(121, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(488, 277)
         Me.Controls.Add(Me.P6)

@@ -170,6 +170,7 @@ Partial Class users
         'users
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScale = False
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(137, Byte), Integer), CType(CType(168, Byte), Integer), CType(CType(180, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(288, 269)
         Me.Controls.Add(Me.Label5)

@@ -26,6 +26,7 @@ Public Class WizardTests
         Const Running As String = "TELBELOR Corporate Server is Installed and running"
         Const Stopped As String = "TELBELOR Corporate Server is Installed but is not running"
         Try
+            Assert.True(Inside(W, W.btn_next1) And Inside(W, W.btn_stop))
             Assert.Equal(Stopped, Shown(W))
             Click(W.btn_start)
             WaitFor(Function() Shown(W) = Running)
