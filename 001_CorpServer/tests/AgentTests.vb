@@ -103,4 +103,24 @@ Public Class AgentTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub RestartedAgentComesBackOnline()
+        Dim F = NewServer()
+        StartListener(F)
+        Using A As New AgentProcess("127.0.0.2", MAC, "PC-TWO")
+            Try
+                WaitFor(Function() Client(F) IsNot Nothing)
+                F.GetInfections(MAC, "127.0.0.2", 12, "REBOOT")
+                Dim Sent As Date = Now
+                ' Only the new process says hello now, once it listens on the agent port.
+                WaitFor(Function() Client(F).ClientTalk > Sent)
+                Assert.Equal(MAC & "?PC-TWO", PC_Query.Exchange("127.0.0.2", "WHO"))
+            Finally
+                F.GetInfections(MAC, "127.0.0.2", 12, "SHUTDOWN")
+                WaitFor(Function() PC_Query.Exchange("127.0.0.2", "WHO") = "UNABLE_TO_CONNECT")
+                Close(F)
+            End Try
+        End Using
+    End Sub
 End Class

@@ -136,12 +136,17 @@ Public Class Dialogs
     Public ReadOnly Typed As New Queue(Of String)
     Private ReadOnly Answer As DialogResult
 
+    ' A timer, not Application.Idle: Mono raises no Idle in a dialog's loop that runs inside
+    ' DoEvents, as one shown from a control's posted event does.
+    Private ReadOnly Ticker As New Timer With {.Interval = 100}
+
     Public Sub New(Optional ByVal Answer As DialogResult = DialogResult.OK)
         Me.Answer = Answer
-        AddHandler Application.Idle, AddressOf Idle
+        AddHandler Ticker.Tick, AddressOf AnswerOpenDialogs
+        Ticker.Start()
     End Sub
 
-    Private Sub Idle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AnswerOpenDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If F.GetType().Name = "MessageBoxForm" Then
                 Shown.Add(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
@@ -156,7 +161,7 @@ Public Class Dialogs
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        RemoveHandler Application.Idle, AddressOf Idle
+        Ticker.Dispose()
     End Sub
 End Class
 

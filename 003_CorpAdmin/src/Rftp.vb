@@ -45,15 +45,15 @@ Public Class Rftp
         fileManager_.Connect()
     End Sub
 
-    Private Sub Disconnect()
+    Private Sub Disconnect() Handles MyBase.FormClosed
         fileManager_.Disconnect()
     End Sub
 
-    Private Sub fileManager_OnError(ByVal sender As Object, ByVal e As AxRcsClient._IFileManagerEvents_OnErrorEvent)
+    Private Sub fileManager_OnError(ByVal sender As Object, ByVal e As AxRcsClient._IFileManagerEvents_OnErrorEvent) Handles fileManager_.OnError
         MessageBox.Show(Me, "termClient_OnError(" & e.msg & ", " & e.stackTrace & ")")
     End Sub
 
-    Private Sub fileManager_OnConnection(ByVal sender As Object, ByVal e As AxRcsClient._IFileManagerEvents_OnConnectionEvent)
+    Private Sub fileManager_OnConnection(ByVal sender As Object, ByVal e As AxRcsClient._IFileManagerEvents_OnConnectionEvent) Handles fileManager_.OnConnection
         MessageBox.Show(Me, "termClient_OnConnection(" + e.eventType + ")")
     End Sub
 

@@ -43,6 +43,7 @@ Public Class RemoteControlTests
 
                 Choose(C, "StartFTP")
                 Pump(Function() A.LogText().Contains("CONNECTED 1667"))
+                Pump(Function() D.Shown.Contains("termClient_OnConnection(connected)"))
             Finally
                 C.Dispose()
             End Try

@@ -32,7 +32,15 @@ Public Module Program
         Directory.CreateDirectory(Path.Combine(Home, "watch"))
         Dim Port As Integer = CInt(If(Global.System.Configuration.ConfigurationManager.AppSettings("AgentPort"), "1201"))
         Dim Listener As New TcpListener(IPAddress.Parse(IP), Port)
-        Listener.Start()
+        ' A restart starts this program while the old process still holds the port for a moment.
+        For Tries As Integer = 1 To 50
+            Try
+                Listener.Start()
+                Exit For
+            Catch ex As SocketException When Tries < 50
+                Thread.Sleep(200)
+            End Try
+        Next
         Console.WriteLine("Agent " & PCName & " (" & MAC & ") listening on " & IP & ":" & Port)
         Dim T As New Thread(Sub()
                                 Do
