@@ -1,10 +1,10 @@
 ' Stand-in for Windows' service control manager, which Mono does not implement: the members of
 ' System.ServiceProcess.ServiceController that the configuration wizard and the server's Stop
 ' Server call (the server compiles this file in). It knows the services named in Services.xml
-' beside it (display name, and the service program's path, relative to that folder). A service runs under Debian's mono-service with the lock file
-' <program>.lock beside the program: it is Running while that file names a live process and
-' Stopped otherwise. Start runs mono-service; Stop sends SIGTERM, on which mono-service runs
-' the service's OnStop.
+' beside it (display name, and the service program's path, relative to that folder). A service
+' runs under Debian's mono-service with the lock file <program>.lock beside the program: it is
+' Running while that file names a live process and Stopped otherwise. Start runs mono-service;
+' Stop sends SIGTERM, on which mono-service runs the service's OnStop.
 Imports System.Diagnostics
 Imports System.IO
 Imports System.Xml
