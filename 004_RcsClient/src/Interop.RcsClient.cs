@@ -107,6 +107,8 @@ namespace RcsClient
             Monitor.Enter(this);
             try
             {
+                // Nothing was ever added, or the last handler is already gone.
+                if (m_aEventSinkHelpers == null) return;
                 // Count is read before RemoveAt. A value of 1 therefore means the list has just
                 // become empty.
                 int count = m_aEventSinkHelpers.Count;
@@ -170,6 +172,7 @@ namespace RcsClient
             Monitor.Enter(this);
             try
             {
+                if (m_aEventSinkHelpers == null) return;
                 // Same removal rule as remove_OnConnection: only the first helper whose error
                 // delegate equals the value is unadvised.
                 int count = m_aEventSinkHelpers.Count;
@@ -291,6 +294,7 @@ namespace RcsClient
             Monitor.Enter(this);
             try
             {
+                if (m_aEventSinkHelpers == null) return;
                 // A count of 1 here means the last terminal handler of any kind is being removed,
                 // which releases the shared connection point.
                 int count = m_aEventSinkHelpers.Count;
@@ -346,6 +350,7 @@ namespace RcsClient
             Monitor.Enter(this);
             try
             {
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
@@ -397,6 +402,7 @@ namespace RcsClient
             Monitor.Enter(this);
             try
             {
+                if (m_aEventSinkHelpers == null) return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
