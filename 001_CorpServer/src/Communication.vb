@@ -14,7 +14,7 @@ Public Class Communication
     End Sub
 
     Sub New(ByRef PF As Form1)
-        MyListener = New SocketProcess(PForm)
         PForm = PF
+        MyListener = New SocketProcess(PForm)
     End Sub
 End Class

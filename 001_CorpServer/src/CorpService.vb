@@ -87,16 +87,22 @@ Public Class CorpService
         myTimer.Enabled = False
         PF = New Form1
         PF.Show()
-        Application.Run()
+        ' The message loop ends when the form closes at stop.
+        Application.Run(PF)
     End Sub
 
     ' OnStop: Put your termination code here
     Protected Overrides Sub OnStop()
+        ' A stop before the form exists cancels its start.
+        myTimer.Enabled = False
+        If PF Is Nothing Then Exit Sub
         PF.ForceClose = 1
         PF.Invoke(New MethodInvoker(AddressOf PF.Close))
     End Sub
 
     Protected Overrides Sub OnShutdown()
+        myTimer.Enabled = False
+        If PF Is Nothing Then Exit Sub
         PF.ForceClose = 1
         PF.Invoke(New MethodInvoker(AddressOf PF.Close))
     End Sub

@@ -198,7 +198,7 @@ Public Class Crypto
     End Function
 
     Public Function genKey(ByVal length As Byte) As String
-        Dim Index As Byte
+        Dim Index As Integer
         Dim entropy As String = "0123456789abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ"
         Dim Rand As New RNGCryptoServiceProvider
         Dim output As String

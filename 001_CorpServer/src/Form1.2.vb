@@ -180,7 +180,7 @@ Partial Public Class Form1
         ' Nothing. The query runs on the calling thread.
         Dim Events As New PC_Query(7, "", Token & "--,--" & session & "--,--" & Message, "", "", "", Nothing, 0)
         For X = 0 To ClientList.Count - 1
-            If ClientList(X).MAC = Mac Then
+            If ClientList(X) IsNot Nothing AndAlso ClientList(X).MAC = Mac Then
                 IP = ClientList(X).IPAddress
                 Exit For
             End If

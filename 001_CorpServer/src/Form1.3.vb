@@ -84,7 +84,7 @@ Partial Public Class Form1
             ' Found prevents a second detail record for a MAC that already has one.
             If Found = 0 Then ClientListD.Add(STobj)
         Catch ex As Exception
-            ErrReport.AddError(STobj.LoggedUser)
+            ErrReport.AddError(STobj.LoggedUser & ": " & ex.Message)
         End Try
     End Sub
     Private Sub StartServer_Click()
@@ -124,10 +124,10 @@ Partial Public Class Form1
     End Sub
     
     Protected Overrides Sub WndProc(ByRef m As Message)
-        Const WM_ENDSESSION As Integer = &H11
+        Const WM_ENDSESSION As Integer = &H16
         ' Without ForceClose, the Closing handler would cancel the close, and the lists would not
-        ' be saved at session end.
-        If m.Msg = WM_ENDSESSION Then
+        ' be saved at session end. A zero WParam means the session goes on.
+        If m.Msg = WM_ENDSESSION AndAlso m.WParam <> IntPtr.Zero Then
             ForceClose = 1
             Application.Exit()
         End If
@@ -160,7 +160,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Action 0 adds, 1 removes and 2 updates. Entries are matched by MAC, ignoring case.
-    ''' Exceptions are swallowed.
+    ''' Exceptions go to the error list.
     ''' </summary>
     Public Sub ManageClientListCollection(ByVal Item As CL, ByVal Action As Short, Optional ByVal Item2 As String = "")
         Dim CL As New CL
@@ -264,6 +264,7 @@ Partial Public Class Form1
             ' This runs after remove and update calls even when no MAC matched.
             Sync.Clients = Me.Crypto.genKey(5)
         Catch ex As Exception
+            ErrReport.AddError(ex.Message)
         End Try
     End Sub
     Public Sub IgnoreClient(ByVal MAC As String)

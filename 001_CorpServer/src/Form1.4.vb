@@ -95,18 +95,20 @@ Partial Public Class Form1
                         Exit For
                     End If
                     If ClientList.Item(J) Is Nothing = False And MacB <> "" Then
-                        ' Seen MACs are joined into one upper-case string, so the match is by
-                        ' substring, not by whole entry.
-                        If MacB.IndexOf(ClientList.Item(J).MAC.ToUpper) > -1 Then
+                        ' Seen MACs are joined into one upper-case string, each between ";", so
+                        ' the match is by whole entry.
+                        If MacB.IndexOf(";" & ClientList.Item(J).MAC.ToUpper & ";") > -1 Then
                             'check if 2 Macs are identical
 
                             Loc = 1
                             ClientList.Remove(ClientList.Item(J))
+                            ' The next entry has moved down to J, so it is checked next.
+                            J = J - 1
 
                         End If
                     End If
                     If Loc = 0 Then
-                        MacB = MacB & ClientList.Item(J).MAc.ToUpper
+                        MacB = MacB & ";" & ClientList.Item(J).MAc.ToUpper & ";"
                     End If
                 Next J
                 CheckDupe = 1
@@ -115,10 +117,12 @@ Partial Public Class Form1
 
                 LastCheck = ""
                 hS = ""
-                Infec = "0"
                 If ClientList.Count <= I Then
                     Exit For
                 End If
+                ' Without a ClientListD entry the client keeps its own infection count.
+                Infec = ClientList.Item(I).Infections
+                If Infec = "" Then Infec = "0"
 
                 ' Clients with status "10" are skipped in every check below.
                 If ClientList.Item(I).Status <> "10" Then

@@ -87,10 +87,11 @@ Public Class SB_saveOptions
     Private Sub LoadCurrentXMLDataSet()
         Try
             OriginalDataSet = New DataSet("myDataSet") ' This is important !!
-            Dim fs As New IO.FileStream(myXmlFilename, IO.FileMode.Open)
-            Dim xmlDoc As New Xml.XmlTextReader(fs)
-            OriginalDataSet.ReadXml(xmlDoc)
-            xmlDoc.Close()
+            Using fs As New IO.FileStream(myXmlFilename, IO.FileMode.Open)
+                Dim xmlDoc As New Xml.XmlTextReader(fs)
+                OriginalDataSet.ReadXml(xmlDoc)
+                xmlDoc.Close()
+            End Using
             myTable = OriginalDataSet.Tables("options")
 
             data_loaded = True
@@ -114,17 +115,19 @@ Public Class SB_saveOptions
 
     Public Sub SaveCurrentDataSet()
         Dim path As String = myXmlFilename
-        Dim fs As New IO.FileStream(path, IO.FileMode.Create)
-        Dim xmlDoc As New Xml.XmlTextWriter(fs, System.Text.Encoding.Unicode)
-        OriginalDataSet.WriteXml(xmlDoc)
-        xmlDoc.Flush()
-        fs.Close()
+        Using fs As New IO.FileStream(path, IO.FileMode.Create)
+            Dim xmlDoc As New Xml.XmlTextWriter(fs, System.Text.Encoding.Unicode)
+            OriginalDataSet.WriteXml(xmlDoc)
+            xmlDoc.Flush()
+        End Using
     End Sub
 
     Public Sub New()
 
         myXmlFilename = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename)
-        If CheckForXMLDoc() = False Then
+        If CheckForXMLDoc() = True Then LoadCurrentXMLDataSet()
+        ' A missing, unreadable or empty file starts again from the defaults.
+        If myTable Is Nothing Then
             CreateXMLDataSet()
             SetOption("NetProbe", "5")
             SetOption("SnapProbe", "20")
@@ -136,8 +139,6 @@ Public Class SB_saveOptions
             SetOption("M3", "1")
             SetOption("M4", "0")
             SetOption("BP", "1")
-        Else
-            LoadCurrentXMLDataSet()
         End If
     End Sub
 

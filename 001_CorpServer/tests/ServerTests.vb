@@ -37,6 +37,9 @@ Public Class ServerTests
             Assert.Equal(9, F.AllOptions.NetProbe)
             Assert.Equal(20, F.AllOptions.SnapProbe)
             Assert.Equal("9", New SB_saveOptions().GetOption("NetProbe"))
+            ' A file that cannot be read gives the defaults again.
+            WriteList("Options.xml", "<myDataSet><options>")
+            Assert.Equal("5", New SB_saveOptions().GetOption("NetProbe"))
         Finally
             Close(F)
         End Try
@@ -97,8 +100,12 @@ Public Class ServerTests
             F.ClientList(0).ClientTalk = Now
             F.ClientList(1).ClientTalk = Now
             F.ClientList(1).Lic = 1
+            ' Heard from five and a half minutes ago: still online, and its count stays.
+            F.ManageClientListCollection(New CL With {.MAC = "CC", .Status = "1", .IPAddress = "127.0.0.4", .Infections = "2"}, 0)
+            F.ClientList(2).ClientTalk = Now.AddSeconds(-330)
             F.ClientListD.Add(New CLD With {.MAC = "AA", .LoggedUser = "alice", .INFECTIONS = "3", .DATASAMPLE = Now})
             F.DataMan(Nothing)
+            Assert.Equal("2", F.ClientList(2).Infections)
             Assert.Equal("1", F.ClientList(0).Status)
             Assert.Equal("alice", F.ClientList(0).User)
             Assert.NotEqual("alice", F.ClientList(1).User)
