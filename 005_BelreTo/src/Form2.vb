@@ -23,53 +23,53 @@ Public Class Form2
 
             Case 1
 
-                ' The page is placed and sized to the form before its anchor is set, so the anchor
-                ' keeps these full-size margins and the page stretches with the window.
+                ' The page is placed and sized to the client area before its anchor is set, so the
+                ' anchor keeps these full-size margins and the page stretches with the window.
                 P1.Visible = True
                 P1.Left = 0
                 P1.Top = 0
-                P1.Width = Me.Width
-                P1.Height = Me.Height
+                P1.Width = Me.ClientSize.Width
+                P1.Height = Me.ClientSize.Height
                 P1.Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom Or AnchorStyles.Left
 
             Case 2
                 P2.Visible = True
                 P2.Left = 0
                 P2.Top = 0
-                P2.Width = Me.Width
-                P2.Height = Me.Height
+                P2.Width = Me.ClientSize.Width
+                P2.Height = Me.ClientSize.Height
                 P2.Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom Or AnchorStyles.Left
 
             Case 3
                 P3.Visible = True
                 P3.Left = 0
                 P3.Top = 0
-                P3.Width = Me.Width
-                P3.Height = Me.Height
+                P3.Width = Me.ClientSize.Width
+                P3.Height = Me.ClientSize.Height
                 P3.Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom Or AnchorStyles.Left
 
             Case 4
                 P4.Visible = True
                 P4.Left = 0
                 P4.Top = 0
-                P4.Width = Me.Width
-                P4.Height = Me.Height
+                P4.Width = Me.ClientSize.Width
+                P4.Height = Me.ClientSize.Height
                 P4.Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom Or AnchorStyles.Left
 
             Case 5
                 P5.Visible = True
                 P5.Left = 0
                 P5.Top = 0
-                P5.Width = Me.Width
-                P5.Height = Me.Height
+                P5.Width = Me.ClientSize.Width
+                P5.Height = Me.ClientSize.Height
                 P5.Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom Or AnchorStyles.Left
 
             Case 6
                 P6.Visible = True
                 P6.Left = 0
                 P6.Top = 0
-                P6.Width = Me.Width
-                P6.Height = Me.Height
+                P6.Width = Me.ClientSize.Width
+                P6.Height = Me.ClientSize.Height
                 P6.Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom Or AnchorStyles.Left
 
         End Select

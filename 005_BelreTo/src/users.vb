@@ -39,25 +39,21 @@ Public Class users
                 Exit Sub
             End If
         Next
-        ' When Pass1 is exactly ten asterisks, every password check, including the match with
-        ' Pass2, is skipped and that text is stored as the password.
-        If Pass1.Text <> "**********" Then
-            If Len(Pass1.Text) < 4 Or Len(Pass1.Text) > 20 Then
-                MsgBox("Password must between 4 and 20 charactors in length.", 48 + 0, "Password Error")
-                Exit Sub
-            End If
-            If InStr(Pass1.Text, " ") > 0 Then
-                MsgBox("Password cannot contain any spaces.", 48 + 0, "Password Error")
-                Exit Sub
-            End If
-            If IsAlphaNumeric(Pass1.Text) = False Then
-                MsgBox("Password can only contain letters and numbers.", 48 + 0, "Password Error")
-                Exit Sub
-            End If
-            If Pass1.Text <> Pass2.Text Then
-                MsgBox("Your password and verify password fields do not match.", 48 + 0, "Password Error")
-                Exit Sub
-            End If
+        If Len(Pass1.Text) < 4 Or Len(Pass1.Text) > 20 Then
+            MsgBox("Password must between 4 and 20 charactors in length.", 48 + 0, "Password Error")
+            Exit Sub
+        End If
+        If InStr(Pass1.Text, " ") > 0 Then
+            MsgBox("Password cannot contain any spaces.", 48 + 0, "Password Error")
+            Exit Sub
+        End If
+        If IsAlphaNumeric(Pass1.Text) = False Then
+            MsgBox("Password can only contain letters and numbers.", 48 + 0, "Password Error")
+            Exit Sub
+        End If
+        If Pass1.Text <> Pass2.Text Then
+            MsgBox("Your password and verify password fields do not match.", 48 + 0, "Password Error")
+            Exit Sub
         End If
 
 
