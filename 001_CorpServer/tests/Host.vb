@@ -156,6 +156,10 @@ Public Class Dialogs
                 ' An InputBox: its text box takes the next typed answer, then OK.
                 F.Controls.OfType(Of TextBox).First().Text = Typed.Dequeue()
                 F.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+            ElseIf F.GetType().Name = "DialogForm" And Typed.Count > 0 Then
+                ' A save dialog: its file name box takes the next typed answer, then Save.
+                F.Controls.OfType(Of ComboBox).First(Function(B) B.DropDownStyle = ComboBoxStyle.DropDown).Text = Typed.Dequeue()
+                F.Controls.OfType(Of Button).First(Function(B) B.Text = "Save").PerformClick()
             End If
         Next
     End Sub

@@ -231,6 +231,7 @@ Public Class AnitSpyware
         SplitScanData = Split(Replace(Replace(ScanData, "SCNSTS:", ""), "KEYACCEPTED", ""), "--,--")
         If Mid(SplitScanData(0), 1, 4) = "none" Then
             ScanStatus.Enabled = False
+            ScanImage.Enabled = False
             StartScan.Enabled = True
             StopScan.Enabled = False
             noscan1.Visible = True

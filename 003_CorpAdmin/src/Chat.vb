@@ -40,14 +40,15 @@ Public Class Chat
         If Replace(Msg.Text, " ", "") = "" Then
             MsgBox("Please enter data to send.", MsgBoxStyle.Critical, "Sending Error")
         Else
-            Threading.ThreadPool.QueueUserWorkItem(AddressOf SendChat)
+            ' The boxes are read and cleared here on the window's thread; the pool thread only
+            ' sends the copy it is handed.
+            AddTextSentMessage(Msg.Text)
+            Threading.ThreadPool.QueueUserWorkItem(AddressOf SendChat, Msg.Text)
+            Msg.Text = ""
         End If
     End Sub
     Private Sub SendChat(ByVal Sys As Object)
-        AddTextSentMessage(Msg.Text)
-        ' Keep a copy before clearing the box; otherwise an empty string would be sent.
-        Dim temp As String = Msg.Text
-        Msg.Text = ""
+        Dim temp As String = Sys
         PForm.Manager.SendMsg(MAC, PForm.Token, Session, temp)
     End Sub
     Private Sub AddTextSentMessage(ByVal Message As String)

@@ -380,7 +380,7 @@ Partial Public Class Form1
                     Me.AllClients.Items(Y).SubItems(3).Text = "Client Online v" & VR
                 End If
             End If
-        ElseIf S = "0" And DateDiff("n", TM, Me.SvrTime) > 10 Then
+        ElseIf S = "0" AndAlso DateDiff("n", TM, Me.SvrTime) > 10 Then
             Me.AllClients.Items(Y).ImageIndex = 5
             If Me.AllClients.Items(Y).SubItems(3).Text <> "PC Offline" Then
                 Me.AllClients.Items(Y).SubItems(3).Text = "PC Offline"

@@ -78,7 +78,7 @@ Partial Public Class Form1
                 If UCase(ChatSessions(Counter).session) = UCase(MySess) Then
 
                     Try
-                        ChatSessions(Counter).AddTextReceivedMessage(Replace(ChatParts(Counter2), MySess, ""))
+                        ChatSessions(Counter).AddTextReceivedMessage(VB.Mid$(ChatParts(Counter2), 6))
                         ChatSessions(Counter).Show()
                     Catch ex As Exception
                         ' A window that can no longer accept text is dropped from ChatSessions.
@@ -154,12 +154,12 @@ Partial Public Class Form1
             R33.Enabled = True
             R_3.Enabled = True
             R3.ForeColor = Drawing.Color.DarkGreen
-            R3.ForeColor = Drawing.Color.DarkGreen
+            r3d.ForeColor = Drawing.Color.DarkGreen
         Else
             R33.Enabled = False
             R_3.Enabled = False
             R3.ForeColor = Drawing.Color.DimGray
-            R3.ForeColor = Drawing.Color.DimGray
+            r3d.ForeColor = Drawing.Color.DimGray
         End If
     End Sub
 
@@ -419,10 +419,10 @@ Partial Public Class Form1
                 End If
             End If
         Next
-        If Counter - 1 = 0 Then
+        If Counter = 0 Then
             MsgBox("No items found matching the report criteria", MsgBoxStyle.Information, "TELBELOR Corporate Report Result")
         End If
-        ResultCount.Text = Counter - 1 & " Results Found"
+        ResultCount.Text = Counter & " Results Found"
     End Sub
 
 
@@ -470,7 +470,7 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        For Counter As Int64 = 0 To ScheduleList.Count
+        For Counter As Int64 = 0 To ScheduleList.Count - 1
             ' Schedules are matched by name, and only the first match is removed.
             If ScheduleList.Item(Counter).Name = AllSchedules.Items(AllSchedules.SelectedIndices.Item(0)).Text Then
                 'unset the value
@@ -596,10 +596,12 @@ Partial Public Class Form1
             For Counter = 0 To AllReports.Items.Count - 1
                 'all columns
                 For Counter2 = 0 To AllReports.Columns.Count - 1
+                    ' Each value is quoted, its quotes doubled, so the commas that join a row's
+                    ' drives stay inside their column.
                     If Counter2 = Counter3 Then
-                        Data = Data & AllReports.Items(Counter).SubItems.Item(Counter2).Text & vbCrLf
+                        Data = Data & """" & Replace(AllReports.Items(Counter).SubItems.Item(Counter2).Text, """", """""") & """" & vbCrLf
                     Else
-                        Data = Data & AllReports.Items(Counter).SubItems.Item(Counter2).Text & ","
+                        Data = Data & """" & Replace(AllReports.Items(Counter).SubItems.Item(Counter2).Text, """", """""") & """" & ","
                     End If
                 Next
             Next

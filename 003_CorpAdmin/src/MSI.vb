@@ -75,6 +75,13 @@ Public Class MSI
         If MSIAction = 1 Then
             Dim MCOLTMP As New Collection
             Dim MSICount As Long
+            ' A new name may not be another entry's.
+            For MSICount = 1 To PForm.MSICol.Count
+                If UCase(PForm.MSICol.Item(MSICount).MSIName) = UCase(MSIName.Text) And UCase(MSIName.Text) <> UCase(MSIO.MSIName) Then
+                    MsgBox("MSI Name already exists.", 48, "MSI Add Error")
+                    Exit Sub
+                End If
+            Next
             ' The entry is matched on its name before editing, ignoring case, so a renamed entry
             ' is still found. The collection is rebuilt in the same order.
             For MSICount = 1 To PForm.MSICol.Count

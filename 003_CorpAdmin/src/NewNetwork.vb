@@ -58,9 +58,9 @@ Public Class NewNetwork
         Dim Network As Form1.NetworkOBJ
         Dim Log As String
 
-        ' Only the last octets are compared because the first three octets are mirrored from
-        ' Range1.
-        If Range1.txtRD.Text = Range2.txtRD.Text Then
+        ' Only the last octets are compared, as numbers, because the first three octets are
+        ' mirrored from Range1. The range must run upwards.
+        If Val(Range1.txtRD.Text) >= Val(Range2.txtRD.Text) Then
             MsgBox("Please enter a different starting and ending range" & vbNewLine & "For Example: 192.168.1.0 - 192.168.1.255", MsgBoxStyle.Exclamation, "Network Range Error")
             Exit Sub
         End If

@@ -99,7 +99,7 @@ Public Class SB_Help
         ChildNodesExist = False
         myOption = "CAT"
         Dim retStr As String = GetOption(option_name)
-        If retStr.Trim <> "NO_OPTION_FOUND" Then
+        If retStr.Trim = "OPTION_FOUND" Then
             ChildNodesExist = True
             Return help_cat
         Else : Return Nothing
@@ -288,12 +288,16 @@ Public Class SB_Help
                 OriginalDataSet.Tables("sb_help").EndLoadData()
             Else
                 myDataRow = OriginalDataSet.Tables("sb_help_categories").NewRow() 'Create a new row by creating an empty one
-                ' The new id is the current number of categories. Ids 0, 1 and 2 give 3 next, but
-                ' after deleting one of them the next id is 2.
-                myDataRow("sb_help_cat_id") = myOptionsTable.Rows.Count
+                ' The new id is one above the highest id in use, so a deleted category's id is
+                ' never handed out while a later one still has it.
+                Dim NextId As Integer = 0
+                For Each Row As DataRow In myOptionsTable.Rows
+                    If CInt(Row("sb_help_cat_id")) >= NextId Then NextId = CInt(Row("sb_help_cat_id")) + 1
+                Next
+                myDataRow("sb_help_cat_id") = NextId
                 ' Category names are stored without Trim, unlike the topic fields above.
                 myDataRow("sb_help_cat_name") = sb_option_value
-                OriginalDataSet.Tables("sb_help_categories").BeginInit()
+                OriginalDataSet.Tables("sb_help_categories").BeginLoadData()
                 OriginalDataSet.Tables("sb_help_categories").LoadDataRow(myDataRow.ItemArray, True)
                 OriginalDataSet.Tables("sb_help_categories").EndLoadData()
             End If
@@ -380,15 +384,14 @@ Public Class SB_Help
     End Sub
 
     ''' <summary>
-    ''' File.Exists resolves myXmlFilename against the current working directory. Load and save use
-    ''' the executable's folder, so the two agree only when these are the same folder.
+    ''' Looks in the executable's folder, where load and save read and write the file.
     ''' </summary>
     Public Function CheckForXMLDoc() As Boolean
         '***********************************************************************
         'Pre:   Check for the existence of the options XML file
         'Post:  Returns true if the file exists and false if it does not exist
         '***********************************************************************
-        If File.Exists(myXmlFilename) Then
+        If File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_Help).Assembly.Location), myXmlFilename)) Then
             Return True
         Else
             Return False
@@ -515,7 +518,8 @@ Public Class SB_Help
         NumOfKeySearch = 0
         ' The keyword may appear anywhere in the text. The keyword disk gives sb_help_value
         ' like'%disk%', and parent_index must equal sb_help_cat exactly.
-        Dim selectQuery As String = "sb_help_value like'%" + Replace(keyword_search.Trim, "'", "''") + "%' AND sb_help_cat ='" + Replace(parent_index, "'", "''") + "'"
+        ' Wildcards and brackets in the keyword are bracketed, so they match as themselves.
+        Dim selectQuery As String = "sb_help_value like'%" + Replace(Text.RegularExpressions.Regex.Replace(keyword_search.Trim, "[\[\]*%]", "[$0]"), "'", "''") + "%' AND sb_help_cat ='" + Replace(parent_index, "'", "''") + "'"
         Dim orderQuery As String = "sb_help_name ASC"
         Dim i As Integer
         myDataRows = myTable.Select(selectQuery, orderQuery, DataViewRowState.CurrentRows)

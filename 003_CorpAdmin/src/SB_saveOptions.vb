@@ -56,8 +56,7 @@ Public Class SB_saveOptions
     End Sub
 
     ''' <summary>
-    ''' Any exception while loading or searching is caught and the function ends without a Return,
-    ''' so the caller gets Nothing rather than a default.
+    ''' Any exception while loading or searching is caught, and the caller gets the default.
     ''' </summary>
     Public Function GetOption(ByRef option_name As String) As String
         '***********************************************************************
@@ -90,6 +89,7 @@ Public Class SB_saveOptions
                 Return GetDefault(option_name)                      'If the option is not found
             End If
         Catch ex As Exception
+            Return GetDefault(option_name)
         End Try
     End Function
     Public Sub DeleteOption(ByRef option_name As String)
@@ -169,7 +169,7 @@ Public Class SB_saveOptions
         'Pre:   Check for the existence of the options XML file
         'Post:  Returns true if the file exists and false if it does not exist
         '***********************************************************************
-        If File.Exists(myXmlFilename) Then
+        If File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename)) Then
             Return True
         Else
             Return False
@@ -185,16 +185,17 @@ Public Class SB_saveOptions
         'Create a dataSet and fill it with the existing XML doc
         OriginalDataSet = New DataSet("myDataSet")
         'Define a file stream to open the XML file
-        Dim fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename), FileMode.Open)
-        Dim xmlTRead As XmlTextReader = New XmlTextReader(fs)
+        Using fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename), FileMode.Open)
+            Dim xmlTRead As XmlTextReader = New XmlTextReader(fs)
 
-        OriginalDataSet.ReadXml(xmlTRead)
+            OriginalDataSet.ReadXml(xmlTRead)
 
-        xmlTRead.Close()
+            xmlTRead.Close()
+        End Using
 
-        ' No fallback table is created here, so a file without an options element leaves myTable
-        ' as Nothing.
         myTable = OriginalDataSet.Tables("options")
+        ' A file whose last option was deleted has no options element: start an empty table.
+        If myTable Is Nothing Then CreateXMLDataSet()
     End Sub
 
     Private Function CheckForOption() As Boolean

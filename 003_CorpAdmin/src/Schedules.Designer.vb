@@ -167,7 +167,7 @@ Partial Class Schedules
         '
         Me.E1T.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.E1T.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.E1T.Items.AddRange(New Object() {"6 PM", "7 PM", "8 PM", "9 PM", "10 PM", "11 PM", "12 PM", "1 AM", "2 AM", "3 AM", "4 AM", "5 AM", "6 AM", "7 AM", "8 AM", "9 AM", "10 AM", "11 AM", "12 AM", "1 PM", "2 PM", "3 PM", "4 PM", "5 PM"})
+        Me.E1T.Items.AddRange(New Object() {"6 PM", "7 PM", "8 PM", "9 PM", "10 PM", "11 PM", "12 AM", "1 AM", "2 AM", "3 AM", "4 AM", "5 AM", "6 AM", "7 AM", "8 AM", "9 AM", "10 AM", "11 AM", "12 PM", "1 PM", "2 PM", "3 PM", "4 PM", "5 PM"})
         Me.E1T.Location = New System.Drawing.Point(432, 104)
         Me.E1T.Name = "E1T"
         Me.E1T.Size = New System.Drawing.Size(168, 23)

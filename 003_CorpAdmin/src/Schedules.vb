@@ -123,6 +123,11 @@ Public Class Schedules
         ' Duplicate names are rejected only for new events, and the check ignores case. Edits keep
         ' CurrS because EventName is disabled in that mode.
         If Action = 0 Then
+            ' The fields are joined with commas, so a name needs text and no comma of its own.
+            If Trim(EventName.Text) = "" Or InStr(EventName.Text, ",") > 0 Then
+                MsgBox("Please enter a name for this Scheduled Event, without commas.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Scheduled Events")
+                Exit Sub
+            End If
             For A = 0 To Pform.ScheduleList.Count - 1
                 If UCase(EventName.Text) = UCase(Pform.ScheduleList.Item(A).Name) Then
                     MsgBox("Please choose a different name for this Scheduled Event, the name you have chosen is already taken.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Scheduled Events")

@@ -75,9 +75,9 @@ Public Class User_Win
             End If
         Next
 
-        ' When Pass1 holds exactly ten asterisks, every password check is skipped, including the
-        ' match with Pass2, and that literal text is still copied into NewUser.Password below.
-        If Not Pass1.Text = "**********" Then
+        ' When an edited user's Pass1 holds exactly ten asterisks, the stored password is kept, so
+        ' every password check is skipped. A new user's password is always checked.
+        If Not Pass1.Text = "**********" Or Action = 0 Then
 
             If Len(Pass1.Text) < 3 Or Len(Pass1.Text) > 20 Then
                 MsgBox("Password must between 4 and 20 charactors in length.", 48, "Password Error")

@@ -34,16 +34,22 @@ Public Class rmwait
         If (rv.IndexOf("42") > 0) Then
             s = IO.Path.Combine(Application.StartupPath, "TermClient.exe") & " ""{32183978-F560-4544-BB0C-0EC89244BBA2}"" ""-host=" + IP + ":1666"" -u=" + UCase(PForm.Token)
 
-            XSet = TermClient.Options
-            XSet.ShowAddressDialog = False
-            XSet.ShowErrors = False
-            XSet.ServerHost = IP
-            XSet.ExUserName = "Administrator"
-            XSet.ExPassword = PForm.Token.ToUpper
-            XSet.VNCPassword = PForm.Token.ToUpper
-            XSet.ServerPort = Int32.Parse(1666)
-            TermClient.Options = XSet
-            TermClient.Connect()
+            ' The control is set up and connected on the window's thread, which owns it, unless the
+            ' window has been closed meanwhile.
+            If IsHandleCreated Then
+                Me.Invoke(New MethodInvoker(Sub()
+                                                XSet = TermClient.Options
+                                                XSet.ShowAddressDialog = False
+                                                XSet.ShowErrors = False
+                                                XSet.ServerHost = IP
+                                                XSet.ExUserName = "Administrator"
+                                                XSet.ExPassword = PForm.Token.ToUpper
+                                                XSet.VNCPassword = PForm.Token.ToUpper
+                                                XSet.ServerPort = Int32.Parse(1666)
+                                                TermClient.Options = XSet
+                                                TermClient.Connect()
+                                            End Sub))
+            End If
         Else
 
             MsgBox("We are sorry, but the target machine is unable to connect..." & vbCrLf & "Please try again later", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information, "Remote Desktop")

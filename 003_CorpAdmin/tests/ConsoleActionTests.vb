@@ -140,6 +140,24 @@ Public Class ConsoleActionTests
                 M.MSIName.Text = "Tool2"
                 Click(M.ButAction)
                 Assert.Equal("Tool2", P.Server.MSIList(0).MSIName)
+                ' A rename onto another package's name is refused.
+                Click(C.AddMSI)
+                M = Opened(Of Corp_Admin.MSI)()
+                M.MSIName.Text = "Other"
+                M.MSILoc.Text = "file:///tmp/other.msi"
+                Click(M.ButAction)
+                ConsoleTests.Sync(C)
+                SelectRow(C.AllMSI, "Other")
+                Click(C.UpdateMSI)
+                M = Opened(Of Corp_Admin.MSI)()
+                M.MSIName.Text = "TOOL2"
+                Click(M.ButAction)
+                Assert.Contains("MSI Name already exists.", D.Shown)
+                Assert.Equal("Other", P.Server.MSIList(1).MSIName)
+                M.Close()
+                SelectRow(C.AllMSI, "Other")
+                Click(C.RMMSI)
+                WaitFor(Function() P.Server.MSIList.Count = 1)
                 ConsoleTests.Sync(C)
                 SelectRow(C.AllMSI, "Tool2")
                 Click(C.RMMSI)
@@ -147,14 +165,24 @@ Public Class ConsoleActionTests
 
                 Click(C.NewEvent)
                 Dim S = Opened(Of Corp_Admin.Schedules)()
-                S.EventName.Text = "Nightly"
+                S.EventName.Text = "Night,ly"
                 S.E1.Checked = True
-                S.E1T.SelectedIndex = 0
+                ' The entry after 11 PM is midnight.
+                S.E1T.SelectedIndex = 6
                 S.E1D.SelectedIndex = 0
                 Click(S.Save)
+                Assert.Contains("Please enter a name for this Scheduled Event, without commas.", D.Shown)
+                S.EventName.Text = "Nightly"
+                Click(S.Save)
                 Assert.Equal("Nightly", P.Server.ScheduleList(0).Name)
+                Assert.Equal(0, P.Server.ScheduleList(0).NextEvent.Hour)
                 ConsoleTests.Sync(C)
                 SelectRow(C.AllSchedules, "Nightly")
+                ' A row the console's list no longer holds is left alone.
+                Dim Kept = C.ScheduleList(0)
+                C.ScheduleList.Clear()
+                Click(C.RMSchedule)
+                C.ScheduleList.Add(Kept)
                 Click(C.RMSchedule)
                 WaitFor(Function() P.Server.ScheduleList.Count = 0)
             Finally
@@ -186,7 +214,7 @@ Public Class ConsoleActionTests
     Public Sub SoftwareSearchAndReportShowTheServersClients()
         Using P As New Published(NewServer(), 8088), D As New Dialogs
             AddClient(P)
-            P.Server.ClientListD.Add(New CorpServer.CLD With {.MAC = "AA", .OSINFO = "Debian", .RAM = "2048?1024", .DRIVE = "/?ext4?5000000000?20000000000", .INSTALLEDAPPS = "bash,?curl", .DATASAMPLE = CStr(Now)})
+            P.Server.ClientListD.Add(New CorpServer.CLD With {.MAC = "AA", .OSINFO = "Debian", .RAM = "2048?1024", .DRIVE = "/?ext4?5000000000?20000000000,/home?ext4?1000000000?2000000000", .INSTALLEDAPPS = "bash,?curl", .DATASAMPLE = CStr(Now)})
             Dim C = LogIn()
             Try
                 For Each Query In {"curl", "zsh"}
@@ -201,11 +229,23 @@ Public Class ConsoleActionTests
                 WaitFor(Function() C.SearchTimer = 0)
                 Tick(C.SoftwareSearchTimer)
                 Assert.Equal("Reception", C.SoftwareResults.Items(0).Text)
+                C.C7.Checked = True
                 Click(C.GenReport)
                 WaitFor(Function() C.ReportReturn = 0)
                 Tick(C.ReportCnt)
                 Assert.Equal("1 Results Found", C.ResultCount.Text)
                 Assert.Contains("Reception", C.AllReports.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(S) S.Text))
+                ' Saved as CSV, the row's drive list stays one field.
+                Dim Csv As String = Path.Combine(Path.GetTempPath(), "report.csv")
+                File.Delete(Csv)
+                D.Typed.Enqueue(Csv)
+                Click(C.Save_CVS)
+                Using Reader As New FileIO.TextFieldParser(Csv) With {.Delimiters = {","}, .HasFieldsEnclosedInQuotes = True}
+                    Dim Header = Reader.ReadFields()
+                    Dim Row = Reader.ReadFields()
+                    Assert.Equal(Header.Length, Row.Length)
+                    Assert.Equal("/: 5/20 GB, /home: 1/2 GB", Row(Array.IndexOf(Header, "Hard Drive Space")))
+                End Using
             Finally
                 C.Dispose()
             End Try
@@ -241,6 +281,9 @@ Public Class ConsoleActionTests
                 Dim Talk = Opened(Of Corp_Admin.Chat)()
                 Talk.Msg.Text = "hello"
                 Click(Talk.SendMsg)
+                ' The box is emptied at once, so a second click sends nothing again.
+                Click(Talk.SendMsg)
+                Assert.Contains("Please enter data to send.", D.Shown)
                 WaitFor(Function() A.LogText().Contains("CHAT hello"))
                 WaitFor(Function()
                             Tick(C.ChatTimer)

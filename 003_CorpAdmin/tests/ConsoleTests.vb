@@ -26,6 +26,17 @@ Public Class ConsoleTests
         Tick(C.SyncData)
     End Sub
 
+    ''' <summary>Runs Job in another working folder, as a console started from elsewhere.</summary>
+    Public Shared Sub FromElsewhere(ByVal Job As Action)
+        Dim Here As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            Job()
+        Finally
+            Environment.CurrentDirectory = Here
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LoginFillsTheListsAfterASyncTick()
         Using P As New Published(NewServer(), 8088)
@@ -33,7 +44,15 @@ Public Class ConsoleTests
             P.Server.GroupList.Add("Sales")
             Dim C = NewConsole()
             Try
-                C.CheckLogin.PerformClick()
+                ' The options file is left with no option at all, and the console runs from
+                ' another folder: the login still saves the server's address beside the console.
+                File.Delete(Path.Combine(Folder, "AdminOptions.xml"))
+                FromElsewhere(Sub()
+                                  C.Opt.SetOption("Keep", "1")
+                                  C.Opt.DeleteOption("Keep")
+                                  C.CheckLogin.PerformClick()
+                                  Assert.Equal("127.0.0.1", New Corp_Admin.SB_saveOptions().GetOption("ServerIP"))
+                              End Sub)
                 Assert.False(C.LoginPanel.Visible)
                 Assert.Equal(1, P.Server.LoggedUsers.Count)
                 Sync(C)
@@ -88,10 +107,12 @@ Public Class ConsoleTests
     Public Sub HelpSearchFindsATopic()
         Dim C As New Console
         Try
-            C.Show()
-            Application.DoEvents()
-            C.tb_search_help.Text = "kick"
-            Click(C.btn_search)
+            FromElsewhere(Sub()
+                              C.Show()
+                              Application.DoEvents()
+                              C.tb_search_help.Text = "kick"
+                              Click(C.btn_search)
+                          End Sub)
             Assert.Equal("Users", C.SearchView.Nodes(0).Text)
             Assert.Equal("Kick a User", C.SearchView.Nodes(0).Nodes(0).Text)
         Finally
