@@ -598,10 +598,11 @@ Partial Public Class Form1
                 For Counter2 = 0 To AllReports.Columns.Count - 1
                     ' Each value is quoted, its quotes doubled, so the commas that join a row's
                     ' drives stay inside their column.
+                    Dim Value As String = """" & Replace(AllReports.Items(Counter).SubItems.Item(Counter2).Text, """", """""") & """"
                     If Counter2 = Counter3 Then
-                        Data = Data & """" & Replace(AllReports.Items(Counter).SubItems.Item(Counter2).Text, """", """""") & """" & vbCrLf
+                        Data = Data & Value & vbCrLf
                     Else
-                        Data = Data & """" & Replace(AllReports.Items(Counter).SubItems.Item(Counter2).Text, """", """""") & """" & ","
+                        Data = Data & Value & ","
                     End If
                 Next
             Next

@@ -31,7 +31,7 @@ Public Class SB_Help
     Private myOptionsTable As DataTable     'Data Table for the help categories
     Private myDataRow As DataRow            'DataRow for holding values to add to the data table
     Private myDataRows() As DataRow         'Data row for retrieved values
-    Private myXmlFilename As String = "SB_Help.xml" 'Path for the XML file
+    Private myXmlFilename As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_Help).Assembly.Location), "SB_Help.xml") 'Path for the XML file, beside the executable
     ''' <summary>
     ''' Every public entry point sets myOption before calling the shared private helpers, which
     ''' branch on it. A new entry point that does not set it inherits the mode of the previous call.
@@ -391,7 +391,7 @@ Public Class SB_Help
         'Pre:   Check for the existence of the options XML file
         'Post:  Returns true if the file exists and false if it does not exist
         '***********************************************************************
-        If File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_Help).Assembly.Location), myXmlFilename)) Then
+        If File.Exists(myXmlFilename) Then
             Return True
         Else
             Return False
@@ -411,7 +411,7 @@ Public Class SB_Help
         'Create a dataSet and fill it with the existing XML doc
         OriginalDataSet = New DataSet("SB_HelpOptions")
         'Define a file stream to open the XML file
-        Dim fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_Help).Assembly.Location), myXmlFilename), FileMode.Open)
+        Dim fs As FileStream = New FileStream(myXmlFilename, FileMode.Open)
         Dim xmlTRead As XmlTextReader = New XmlTextReader(fs)
 
         OriginalDataSet.ReadXml(xmlTRead)
@@ -476,7 +476,7 @@ Public Class SB_Help
         'Pre:   Accepts the XML data set and saves it
         'Post:  Will overwrite the XML file with the dataset contents.
         '***********************************************************************
-        Dim fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_Help).Assembly.Location), myXmlFilename), FileMode.Create) 'name of file can be xxx.xml
+        Dim fs As FileStream = New FileStream(myXmlFilename, FileMode.Create) 'name of file can be xxx.xml
         Dim Xmlwriter As New XmlTextWriter(fs, System.Text.Encoding.Unicode)
         OriginalDataSet.WriteXml(Xmlwriter)
         Xmlwriter.Flush()

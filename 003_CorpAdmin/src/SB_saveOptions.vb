@@ -29,7 +29,7 @@ Public Class SB_saveOptions
     Private myTable As DataTable            'DataTable loaded with existing XML file
     Private myDataRow As DataRow            'DataRow for holding values to add to the data table
     Private myDataRows() As DataRow         'Data row for retrieved values
-    Private myXmlFilename As String = "AdminOptions.xml" 'Path for the XML file
+    Private myXmlFilename As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), "AdminOptions.xml") 'Path for the XML file, beside the executable
 
     '=================================================================
     'Default setting will return "NO_OPTION_FOUND" for unknown options
@@ -169,7 +169,7 @@ Public Class SB_saveOptions
         'Pre:   Check for the existence of the options XML file
         'Post:  Returns true if the file exists and false if it does not exist
         '***********************************************************************
-        If File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename)) Then
+        If File.Exists(myXmlFilename) Then
             Return True
         Else
             Return False
@@ -185,7 +185,7 @@ Public Class SB_saveOptions
         'Create a dataSet and fill it with the existing XML doc
         OriginalDataSet = New DataSet("myDataSet")
         'Define a file stream to open the XML file
-        Using fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename), FileMode.Open)
+        Using fs As FileStream = New FileStream(myXmlFilename, FileMode.Open)
             Dim xmlTRead As XmlTextReader = New XmlTextReader(fs)
 
             OriginalDataSet.ReadXml(xmlTRead)
@@ -227,7 +227,7 @@ Public Class SB_saveOptions
         'Pre:   Accepts the XML data set and saves it
         'Post:  Will overwrite the XML file with the dataset contents.
         '***********************************************************************
-        Dim fs As FileStream = New FileStream(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SB_saveOptions).Assembly.Location), myXmlFilename), FileMode.Create) 'name of file can be xxx.xml
+        Dim fs As FileStream = New FileStream(myXmlFilename, FileMode.Create) 'name of file can be xxx.xml
         Dim Xmlwriter As New XmlTextWriter(fs, System.Text.Encoding.Unicode)
         OriginalDataSet.WriteXml(Xmlwriter)
         Xmlwriter.Flush()
