@@ -16,12 +16,10 @@ namespace RcsClient
         {
             // Runs lazily on the first subscription and again after the last one is removed,
             // because removal nulls both the connection point and the helper list.
-            UCOMIConnectionPoint tmp0 = null;
             // IID of the outgoing event interface; it must match the one the COM object exposes,
             // or FindConnectionPoint fails and no subscription can be made.
             Guid iid = new Guid(0xB4968C37, 0x6F1E, 0x4FDB, 0xB0, 0x1B, 0xD5, 0x40, 0xCB, 0xE4, 0x49, 0x6C);
-            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out tmp0);
-            m_ConnectionPoint = tmp0;
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -67,10 +65,8 @@ namespace RcsClient
         {
             // The connection point and list are created together, so they are either both set or
             // both null after removal.
-            UCOMIConnectionPoint tmp0 = null;
             Guid iid = new Guid(0x18ACDF78, 0xE237, 0x4B92, 0x87, 0x22, 0x8E, 0x4F, 0x22, 0xD7, 0xDE, 0xE1);
-            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out tmp0);
-            m_ConnectionPoint = tmp0;
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -86,11 +82,9 @@ namespace RcsClient
                     Init();
                 }
                 _IFileManagerEvents_SinkHelper helper = new _IFileManagerEvents_SinkHelper();
-                int pdwCookie = 0;
                 // Advise runs before the helper is listed. If it throws, nothing is recorded and
                 // the list keeps only live subscriptions.
-                m_ConnectionPoint.Advise(helper, out pdwCookie);
-                helper.m_dwCookie = pdwCookie;
+                m_ConnectionPoint.Advise(helper, out helper.m_dwCookie);
                 // Each helper carries only one delegate; its other delegate fields stay null,
                 // which is why removal checks for null before Equals.
                 helper.m_OnConnectionDelegate = value;
@@ -155,9 +149,7 @@ namespace RcsClient
                     Init();
                 }
                 _IFileManagerEvents_SinkHelper helper = new _IFileManagerEvents_SinkHelper();
-                int pdwCookie = 0;
-                m_ConnectionPoint.Advise(helper, out pdwCookie);
-                helper.m_dwCookie = pdwCookie;
+                m_ConnectionPoint.Advise(helper, out helper.m_dwCookie);
                 helper.m_OnErrorDelegate = value;
                 m_aEventSinkHelpers.Add(helper);
             }
@@ -224,10 +216,8 @@ namespace RcsClient
         // Methods
         private void Init()
         {
-            UCOMIConnectionPoint tmp0 = null;
             Guid iid = new Guid(0xF69FD986, 0xF8D9, 0x42E1, 0xAD, 0xB5, 0xB5, 0x84, 0x16, 0xD1, 0xD6, 0x73);
-            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out tmp0);
-            m_ConnectionPoint = tmp0;
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -256,10 +246,8 @@ namespace RcsClient
         // Methods
         private void Init()
         {
-            UCOMIConnectionPoint tmp0 = null;
-            Guid iid = new Guid(0xEE365B56, 0x6EEB, 0x4307, 170, 0x26, 0x6D, 0x74, 0xA2, 0x2E, 0x49, 70);
-            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out tmp0);
-            m_ConnectionPoint = tmp0;
+            Guid iid = new Guid(0xEE365B56, 0x6EEB, 0x4307, 0xAA, 0x26, 0x6D, 0x74, 0xA2, 0x2E, 0x49, 0x46);
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -275,9 +263,7 @@ namespace RcsClient
                     Init();
                 }
                 _ITerminalEvents_SinkHelper helper = new _ITerminalEvents_SinkHelper();
-                int pdwCookie = 0;
-                m_ConnectionPoint.Advise(helper, out pdwCookie);
-                helper.m_dwCookie = pdwCookie;
+                m_ConnectionPoint.Advise(helper, out helper.m_dwCookie);
                 // The helper fires only the auth-completed delegate; the same helper type is
                 // reused for connection and error handlers with those fields left null.
                 helper.m_OnAuthCompletedDelegate = value;
@@ -333,9 +319,7 @@ namespace RcsClient
                     Init();
                 }
                 _ITerminalEvents_SinkHelper helper = new _ITerminalEvents_SinkHelper();
-                int pdwCookie = 0;
-                m_ConnectionPoint.Advise(helper, out pdwCookie);
-                helper.m_dwCookie = pdwCookie;
+                m_ConnectionPoint.Advise(helper, out helper.m_dwCookie);
                 helper.m_OnConnectionDelegate = value;
                 m_aEventSinkHelpers.Add(helper);
             }
@@ -385,9 +369,7 @@ namespace RcsClient
                     Init();
                 }
                 _ITerminalEvents_SinkHelper helper = new _ITerminalEvents_SinkHelper();
-                int pdwCookie = 0;
-                m_ConnectionPoint.Advise(helper, out pdwCookie);
-                helper.m_dwCookie = pdwCookie;
+                m_ConnectionPoint.Advise(helper, out helper.m_dwCookie);
                 helper.m_OnErrorDelegate = value;
                 m_aEventSinkHelpers.Add(helper);
             }
