@@ -48,7 +48,7 @@ namespace AxRcsClient
         private readonly SynchronizationContext ui;
         private TcpClient client;
         private StreamWriter writer;
-        protected int Width_, Height_;
+        protected int DesktopWidth, DesktopHeight;
 
         protected RemoteSession() { ui = SynchronizationContext.Current ?? new SynchronizationContext(); }
 
@@ -76,8 +76,8 @@ namespace AxRcsClient
                     writer.WriteLine("AUTH?" + o.ExUserName + "?" + o.ExPassword);
                     string[] reply = (new StreamReader(client.GetStream()).ReadLine() ?? "DENIED").Split('?');
                     if (reply[0] != "OK") throw new IOException("Authentication failed");
-                    Width_ = int.Parse(reply[1]);
-                    Height_ = int.Parse(reply[2]);
+                    DesktopWidth = int.Parse(reply[1]);
+                    DesktopHeight = int.Parse(reply[2]);
                     Raise(() => { Connected("connected"); Authenticated(); });
                 }
                 catch (Exception ex)
@@ -117,7 +117,7 @@ namespace AxRcsClient
         protected override void Authenticated() { OnAuthCompleted?.Invoke(this, EventArgs.Empty); }
 
         /// <summary>The far side's desktop size, known once authenticated.</summary>
-        public void GetDesktopSize(ref int x, ref int y) { x = Width_; y = Height_; }
+        public void GetDesktopSize(ref int x, ref int y) { x = DesktopWidth; y = DesktopHeight; }
 
         public void SendKeys(KeyMask a, KeyMask b, KeyMask c) { Send("KEY?" + a + "+" + b + "+" + c); }
     }
