@@ -25,7 +25,7 @@ Partial Public Class Form1
             X = 0
             For X = 0 To ClientList.Count - 1
                 If Not ClientList(X) Is Nothing Then
-                    If ClientList(X).mac.ToUpper = ClientPC.MAC.ToUpper Then
+                    If ClientList(X).MAC.ToUpper = ClientPC.MAC.ToUpper Then
                         ' A client with status "10" is left untouched, gets no heartbeat refresh
                         ' and gets no policy query.
                         If ClientList(X).Status = "10" Then
@@ -99,7 +99,7 @@ Partial Public Class Form1
         Try
             Dim Pc As Integer
             For Pc = 0 To ClientListD.Count - 1
-                If ClientListD(Pc).Mac = Mac Then
+                If ClientListD(Pc).MAC = Mac Then
                     ' NewClient is 0 only when a sample for this MAC exists and is younger than
                     ' SnapProbe minutes. With SnapProbe 30, a 10-minute-old sample gives 0, and a
                     ' 45-minute-old one or no sample gives 1. The MAC match here is
@@ -264,7 +264,7 @@ Partial Public Class Form1
             If A >= ClientList.Count Then Exit Sub
             If Not ClientList(A) Is Nothing Then
                 ' Every entry with this MAC is updated, and only when F is 0.
-                If Mac.ToUpper = ClientList(A).MAc.ToUpper Then
+                If Mac.ToUpper = ClientList(A).MAC.ToUpper Then
                     If F = 0 Then
                         ClientList(A).ClientTalk = Now
                     End If

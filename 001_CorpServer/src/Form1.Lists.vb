@@ -34,7 +34,7 @@ Partial Public Class Form1
                 ' heartbeat is over five minutes old. Because ManageClientListCollection issues a
                 ' new sync key on every call, a steady client does not change the key on every
                 ' report. All clauses are evaluated, since And/Or do not short-circuit.
-                If STobj.MAC.ToUpper = ClientList.Item(L).MAc.ToUpper And ClientList.Item(L).Status <> St Or STobj.MAC.ToUpper = ClientList.Item(L).MAc.ToUpper And DateDiff("n", ClientList.Item(L).LastHeartBeat, Now) > 5 Or STobj.MAC.ToUpper = ClientList.Item(L).MAc.ToUpper And STobj.LoggedUser <> ClientList.Item(L).User Then
+                If STobj.MAC.ToUpper = ClientList.Item(L).MAC.ToUpper And ClientList.Item(L).Status <> St Or STobj.MAC.ToUpper = ClientList.Item(L).MAC.ToUpper And DateDiff("n", ClientList.Item(L).LastHeartBeat, Now) > 5 Or STobj.MAC.ToUpper = ClientList.Item(L).MAC.ToUpper And STobj.LoggedUser <> ClientList.Item(L).User Then
                     CL = New CL
                     CL.AssignedName = ClientList.Item(L).AssignedName
                     CL.IPAddress = ClientList.Item(L).IPAddress
@@ -61,7 +61,7 @@ Partial Public Class Form1
             ' it is replaced, so a partial report never erases earlier detail. The loop does not
             ' exit on a match, so every entry with this MAC is replaced.
             For L = 0 To ClientListD.Count - 1
-                If ClientListD.Item(L).Mac.ToUpper = STobj.MAC.ToUpper Then
+                If ClientListD.Item(L).MAC.ToUpper = STobj.MAC.ToUpper Then
                     If Trim(STobj.BHO) = "" Then STobj.BHO = ClientListD.Item(L).BHO
                     If Trim(STobj.CPUINFO) = "" Then STobj.CPUINFO = ClientListD.Item(L).CPUINFO
                     If Trim(STobj.DATASAMPLE) = "" Then STobj.DATASAMPLE = ClientListD.Item(L).DATASAMPLE

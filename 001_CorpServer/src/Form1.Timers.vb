@@ -3,63 +3,63 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Zr records the last step reached, so an error is reported as "1002.&lt;step&gt;" and shows
-    ''' how far the tick got.
+    ''' Stage records the last step reached, so an error is reported as "1002.&lt;step&gt;" and
+    ''' shows how far the tick got.
     ''' </summary>
     Private Sub NetworkProbe_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NetworkProbe.Tick
-        Dim Zr As Int16 = 0
-        Dim Pq As Int64
+        Dim Stage As Int16 = 0
+        Dim NetIndex As Int64
         Try
-            Zr = 1
+            Stage = 1
             NetworkComputers.Text = ClientList.Count
             MonitoredNetworks.Text = NetworkList.Count
-            Zr = 2
+            Stage = 2
 
-            Zr = 3
-            ' XL counts ticks down to the next full probe. With NetProbe = 5 it is reset to 30 and
-            ' then at once to 29, so every network is probed once every 30 ticks.
-            If XL < 1 Then
+            Stage = 3
+            ' ProbeTicks counts ticks down to the next full probe. With NetProbe = 5 it is reset to 30
+            ' and then at once to 29, so every network is probed once every 30 ticks.
+            If ProbeTicks < 1 Then
                 ' The time of the full probe is kept so DataMan can hold back single-PC probes for
                 ' 6 minutes after it.
                 SmallProbe = Now
                 ' NetworkList is a Collection, which is 1-based, so the loop runs from 1 to Count.
-                For Pq = 1 To NetworkList.Count
-                    Zr = 411
-                    ManNetwork.ProbeNetwork(NetworkList.Item(Pq))
-                    Zr = 422
-                    DispData("Probing Network:" & NetworkList.Item(Pq).NetworkName)
-                Next Pq
-                Zr = 4
-                XL = (AllOptions.NetProbe * 6)
+                For NetIndex = 1 To NetworkList.Count
+                    Stage = 411
+                    ManNetwork.ProbeNetwork(NetworkList.Item(NetIndex))
+                    Stage = 422
+                    DispData("Probing Network:" & NetworkList.Item(NetIndex).NetworkName)
+                Next NetIndex
+                Stage = 4
+                ProbeTicks = (AllOptions.NetProbe * 6)
             End If
-            Zr = 5
-            XL = XL - 1
-            ' XL1 is set to 0 and then raised to 1 on the same tick, so the first save comes on
-            ' tick 81 and each later one 79 ticks after the last.
-            If XL1 = 80 Then
-                Zr = 6
+            Stage = 5
+            ProbeTicks = ProbeTicks - 1
+            ' SaveTicks is set to 0 and then raised to 1 on the same tick, so the first save comes
+            ' on tick 81 and each later one 79 ticks after the last.
+            If SaveTicks = 80 Then
+                Stage = 6
                 ManNetwork.DumpList(0)
                 ManNetwork.DumpList(1)
                 ManNetwork.DumpList(2)
-                Zr = 7
+                Stage = 7
                 ManNetwork.DumpList(3)
                 ManNetwork.DumpList(4)
                 ManNetwork.DumpList(5)
-                Zr = 8
+                Stage = 8
                 ManNetwork.DumpList(6)
                 ManNetwork.DumpList(7)
-                Zr = 9
+                Stage = 9
                 Opt.SaveCurrentDataSet()
-                Zr = 10
+                Stage = 10
                 DispData("Config Files Updated")
-                XL1 = 0
+                SaveTicks = 0
             End If
-            Zr = 11
-            XL1 = XL1 + 1
+            Stage = 11
+            SaveTicks = SaveTicks + 1
 
 
         Catch ex As Exception
-            ErrReport.AddError("1002." & Zr & ": " & ex.Message)
+            ErrReport.AddError("1002." & Stage & ": " & ex.Message)
             'send to errors
         End Try
 
@@ -67,48 +67,48 @@ Partial Public Class Form1
 
 
     Public Sub DataMan(ByVal Obj As Object)
-        Dim Loc As Int16 = 0
+        Dim Duplicate As Int16 = 0
         Dim Reload As Int16 = 0
 
-        Dim PCLocation As String
+        Dim LastTalk As String
         Dim LastCheck As String
         Dim J As Int64
         Dim I As Int64
-        Dim MacB As String
-        Dim UserD As String
-        Dim hS As String
+        Dim SeenMACs As String
+        Dim ClientStatus As String
+        Dim LoggedUser As String
         Dim Infec As String
 
-        Dim SkN As Int16 = 0
+        Dim Probed As Int16 = 0
 
         Try
             ' Duplicate removal runs only on the first pass; CheckDupe is never cleared here.
             If CheckDupe = 0 Then
 
-                MacB = ""
-                Loc = 0
+                SeenMACs = ""
+                Duplicate = 0
                 For J = 0 To ClientList.Count - 1
-                    Loc = 0
+                    Duplicate = 0
                     ' The For bound is fixed when the loop starts, and removals shrink the list,
                     ' so this exit stops reads past the end.
                     If ClientList.Count <= J Then
                         Exit For
                     End If
-                    If ClientList.Item(J) Is Nothing = False And MacB <> "" Then
+                    If ClientList.Item(J) Is Nothing = False And SeenMACs <> "" Then
                         ' Seen MACs are joined into one upper-case string, each between ";", so
                         ' the match is by whole entry.
-                        If MacB.IndexOf(";" & ClientList.Item(J).MAC.ToUpper & ";") > -1 Then
+                        If SeenMACs.IndexOf(";" & ClientList.Item(J).MAC.ToUpper & ";") > -1 Then
                             'check if 2 Macs are identical
 
-                            Loc = 1
+                            Duplicate = 1
                             ClientList.Remove(ClientList.Item(J))
                             ' The next entry has moved down to J, so it is checked next.
                             J = J - 1
 
                         End If
                     End If
-                    If Loc = 0 Then
-                        MacB = MacB & ";" & ClientList.Item(J).MAc.ToUpper & ";"
+                    If Duplicate = 0 Then
+                        SeenMACs = SeenMACs & ";" & ClientList.Item(J).MAC.ToUpper & ";"
                     End If
                 Next J
                 CheckDupe = 1
@@ -116,7 +116,7 @@ Partial Public Class Form1
             For I = 0 To ClientList.Count - 1
 
                 LastCheck = ""
-                hS = ""
+                LoggedUser = ""
                 If ClientList.Count <= I Then
                     Exit For
                 End If
@@ -129,18 +129,18 @@ Partial Public Class Form1
                     If ClientList.Count < I Then
                         Exit For
                     End If
-                    UserD = ClientList.Item(I).status
-                    PCLocation = ClientList.Item(I).ClientTalk
+                    ClientStatus = ClientList.Item(I).Status
+                    LastTalk = ClientList.Item(I).ClientTalk
                     ' ClientTalk is parsed as a date. A client heard from in the last 5 minutes
                     ' counts as online; after 6 minutes it goes offline. Between 5 and 6 minutes
                     ' it is left as it is.
-                    If DateDiff("n", PCLocation, Now) < 5 Then
+                    If DateDiff("n", LastTalk, Now) < 5 Then
                         If ClientListD.Count > -1 Then
                             For J = 0 To ClientListD.Count - 1
                                 If ClientList.Item(I) Is Nothing = False Then
-                                    If ClientList.Item(I).Mac.ToUpper = ClientListD.Item(J).Mac.ToUpper Then
+                                    If ClientList.Item(I).MAC.ToUpper = ClientListD.Item(J).MAC.ToUpper Then
                                         LastCheck = ClientListD.Item(J).DATASAMPLE
-                                        hS = ClientListD.Item(J).LoggedUser
+                                        LoggedUser = ClientListD.Item(J).LoggedUser
                                         Infec = ClientListD.Item(J).Infections
                                         Reload = 1
                                         If Infec = "" Then Infec = "0"
@@ -152,18 +152,18 @@ Partial Public Class Form1
 
                         ' Status "0" to "1" brings the client online and copies its user and
                         ' infection count from the ClientListD entry with the same MAC.
-                        If UserD = "0" Then
+                        If ClientStatus = "0" Then
                             ClientList.Item(I).Status = "1"
-                            ClientList.Item(I).User = hS
+                            ClientList.Item(I).User = LoggedUser
                             ClientList.Item(I).Infections = Infec
                             Reload = 1
                         Else
                             ' Details are fetched again only when the heartbeat is over a minute
                             ' old and differs from the one last handled.
-                            If DateDiff("n", PCLocation, Now) > 1 Then
-                                If Not PCLocation = ClientList.Item(I).LastCHB Then
-                                    ClientList.Item(I).LastCHB = PCLocation
-                                    GetPCdetails(ClientList.Item(I).mac, ClientList.Item(I).IPAddress, ClientList.Item(I).Group, ClientList.Item(I).Lic)
+                            If DateDiff("n", LastTalk, Now) > 1 Then
+                                If Not LastTalk = ClientList.Item(I).LastCHB Then
+                                    ClientList.Item(I).LastCHB = LastTalk
+                                    GetPCdetails(ClientList.Item(I).MAC, ClientList.Item(I).IPAddress, ClientList.Item(I).Group, ClientList.Item(I).Lic)
 
 
 
@@ -171,15 +171,15 @@ Partial Public Class Form1
                             End If
                         End If
                     Else
-                        If DateDiff("n", PCLocation, Now) > 6 Then
-                            If UserD <> "0" Then
+                        If DateDiff("n", LastTalk, Now) > 6 Then
+                            If ClientStatus <> "0" Then
 
                                 ClientList.Item(I).Status = "0"
                                 ClientList.Item(I).Infections = "0"
                                 If ClientListD.Count > -1 Then
                                     For J = 0 To ClientListD.Count - 1
                                         If ClientList.Item(I) Is Nothing = False Then
-                                            If ClientList.Item(I).Mac.ToUpper = ClientListD.Item(J).Mac.ToUpper Then
+                                            If ClientList.Item(I).MAC.ToUpper = ClientListD.Item(J).MAC.ToUpper Then
                                                 ClientListD.Item(J).Infections = "0"
                                                 Reload = 1
                                                 Exit For
@@ -188,13 +188,13 @@ Partial Public Class Form1
                                     Next J
                                 End If
                                 Reload = 1
-                                GetpcDetails(ClientList.Item(I).mac, ClientList.Item(I).IPAddress, ClientList.Item(I).Group, ClientList.Item(I).Lic)
+                                GetPCdetails(ClientList.Item(I).MAC, ClientList.Item(I).IPAddress, ClientList.Item(I).Group, ClientList.Item(I).Lic)
                             Else
 
                                 ' Only one single-PC probe window opens every 6 minutes for all
                                 ' offline clients. SmallProbe is stamped after the loop.
                                 If DateDiff("n", SmallProbe, Now) > 6 Then
-                                    SkN = 1
+                                    Probed = 1
                                     ManNetwork.ProbeSingle(ClientList.Item(I).IPAddress)
                                 End If
 
@@ -209,13 +209,13 @@ Partial Public Class Form1
                     End If
                 End If
             Next I
-            If SkN = 1 Then
+            If Probed = 1 Then
                 SmallProbe = Now
             End If
             For I = 0 To LoggedUsers.Count - 1
                 ' At most one stale user is removed per pass. Exit For also avoids reading by
                 ' index after the removal.
-                If DateDiff("n", LoggedUsers.Item(I).Lastheartbeat, Now) > 2 Then
+                If DateDiff("n", LoggedUsers.Item(I).LastHeartBeat, Now) > 2 Then
                     LoggedUsers.Remove(LoggedUsers.Item(I))
                     Sync.LoggedUsers = Me.Crypto.genKey(5)
                     Exit For
@@ -309,7 +309,7 @@ Partial Public Class Form1
             For J = 0 To ChatDelivery.Count - 1
                 I = ChatDelivery.Item(J).TOKEN
                 If I.ToUpper = Token.ToUpper Then
-                    Chat = Chat & ChatDelivery.Item(J).session & ChatDelivery.Item(J).msg & "--,--"
+                    Chat = Chat & ChatDelivery.Item(J).Session & ChatDelivery.Item(J).MSG & "--,--"
                     C.Add(J)
                 End If
             Next J

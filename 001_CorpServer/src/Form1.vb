@@ -190,8 +190,8 @@ Partial Public Class Form1
     Private Crypto As New Crypto
 
     Private RM As RemotingIni
-    Private XL As Long
-    Private XL1 As Long
+    Private ProbeTicks As Long
+    Private SaveTicks As Long
 
     Public PK As New KObj
     ''' <summary>

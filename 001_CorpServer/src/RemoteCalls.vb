@@ -7,7 +7,7 @@ Public Class RemoteCalls
     Inherits Global.Base.Base
     Public SvrForm As Form1
     Private Crypto As New Crypto
-    Private Const DEAD As String = "-LOGOUT-"
+    Private Const LOGGED_OUT As String = "-LOGOUT-"
     Private Const HIDDEN As String = "**********"
 
     Public Sub New()
@@ -83,7 +83,7 @@ Public Class RemoteCalls
     ''' DS, DE and C (empty when unlicensed), joined by "-,-".
     ''' </summary>
     Public Overrides Function SyncData(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim K As KObj = SvrForm.PK
         Dim Lic As String() = {"", "", "", ""}
         If K.User <> "" Then Lic = {K.User, CStr(K.DS), CStr(K.DE), CStr(K.C)}
@@ -98,7 +98,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function SyncPCList(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         For Each C As CL In SvrForm.ClientList.ToArray()
             ' An online client without a licence seat shows as "Client Installed: Unlicensed".
@@ -110,7 +110,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function SyncGroupList(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         R.Append(Record("--,--", "Default Group", SvrForm.Opt.GetOption("Mode"), SvrForm.Opt.GetOption("M")))
         For Each G As String In SvrForm.GroupList
@@ -121,7 +121,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function SyncNetworkList(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         For Each N As Network.NetworkOBJ In SvrForm.NetworkList
             R.Append(Record("-,-", N.NetworkName, N.StartIp, N.EndIp, N.NetworkIp))
@@ -130,7 +130,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function SyncUsersList(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         For Each U As Network.User In SvrForm.Users
             R.Append(Record("-,-", U.Username, HIDDEN, U.FirstName, U.LastName, U.Account, U.LastLog))
@@ -139,7 +139,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function SyncLoggedUsers(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         For Each S As UserSession In SvrForm.LoggedUsers.ToArray()
             R.Append(Record(",", S.Username, S.IP, S.LogonTime, S.Token))
@@ -148,7 +148,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function SyncMSI(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         For Each M As MSIobj In SvrForm.MSIList.ToArray()
             R.Append(Record(",", M.MSIName, M.MSIurl, M.MSI_RequireAuth, M.MSIUser, M.MSIPass))
@@ -158,7 +158,7 @@ Public Class RemoteCalls
 
     ''' <summary>Version, date and MD5 of the live-update files, one line each.</summary>
     Public Overrides Function SyncUPD(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         With SvrForm.ClientFiles
             Return Record(",", .ClientVer, .ClientDate, .ClientMD5) & Record(",", .DBSize, .DBDate, .DBMD5) &
                 Record(",", .DelVer, .DelDate, .DelMD5) & Record(",", .DQVer, .DQDate, .DQMD5) &
@@ -168,7 +168,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function SyncSchedule(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         For Each S As Schedule In SvrForm.ScheduleList.ToArray()
             R.Append(Record("-,-", S.Name, S.WindowsUpdate, S.S_Day, S.S_Hour, S.WakeOnLAN, S.ScheduledScan, S.Schedule_Del, S.Group))
@@ -177,12 +177,12 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function GiveOptions(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Return Join({SvrForm.Opt.GetOption("NetProbe"), SvrForm.Opt.GetOption("SnapProbe"), SvrForm.Opt.GetOption("AutoUpdate")}, "-,-")
     End Function
 
     Public Overrides Function SyncCHAT(ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Return SvrForm.GetChat(Token)
     End Function
 #End Region
@@ -275,7 +275,7 @@ Public Class RemoteCalls
     End Sub
 
     Public Overrides Function GetPolicy(ByVal Group As String, ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Return SvrForm.getPolicy_internal(Group)
     End Function
 
@@ -363,7 +363,7 @@ Public Class RemoteCalls
     End Sub
 
     Public Overrides Function SearchSoftware(ByVal Query As String, ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Return New SearchReport(SvrForm.ClientList, SvrForm.ClientListD).SearchSoftware(Query)
     End Function
 
@@ -374,7 +374,7 @@ Public Class RemoteCalls
     ''' --,--RAM--,--OS.
     ''' </summary>
     Public Overrides Function GetReport(ByVal Criteria As String, ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Dim R As New Text.StringBuilder
         For Each C As CL In SvrForm.ClientList.ToArray()
             Dim D As New CLD
@@ -415,7 +415,7 @@ Public Class RemoteCalls
     End Function
 
     Public Overrides Function GetPCInfo(ByVal MAC As String, ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         For Each D As CLD In SvrForm.ClientListD.ToArray()
             If D.MAC.ToUpper = MAC.ToUpper Then Return PC_Query.Tagged(D)
         Next
@@ -451,12 +451,12 @@ Public Class RemoteCalls
     End Sub
 
     Public Overrides Function RDesk(ByVal Token As String, ByVal MAC As String, ByVal Password As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Return SvrForm.GetInfections(MAC, IPOf(MAC), 11, Password)
     End Function
 
     Public Overrides Function ShowInfections(ByVal MAC As String, ByVal IP As String, ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Return SvrForm.GetInfections(MAC, IP, 2)
     End Function
 
@@ -467,7 +467,7 @@ Public Class RemoteCalls
     End Sub
 
     Public Overrides Function ScanStatus(ByVal MAC As String, ByVal IP As String, ByVal Token As String) As String
-        If Session(Token) Is Nothing Then Return DEAD
+        If Session(Token) Is Nothing Then Return LOGGED_OUT
         Return SvrForm.GetInfections(MAC, IP, 9)
     End Function
 
