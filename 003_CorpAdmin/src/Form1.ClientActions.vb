@@ -283,9 +283,9 @@ Partial Public Class Form1
             Dim C As Integer
             For C = 0 To Me.AllGroups.Items.Count - 1
                 If CRgroup = Me.AllGroups.Items(C).Text Then
-                    ' When Xall differs from the count in the current group's row, the whole list
-                    ' is rebuilt instead of patched in place.
-                    If Xall <> CLng(Me.AllGroups.Items(C).SubItems(1).Text) Then
+                    ' When GroupClientCount differs from the count in the current group's row, the
+                    ' whole list is rebuilt instead of patched in place.
+                    If GroupClientCount <> CLng(Me.AllGroups.Items(C).SubItems(1).Text) Then
                         RefreshClientList(0)
                         Exit Sub
                     End If

@@ -56,7 +56,7 @@ Partial Public Class Form1
         tb1.Hide()
         TabControl1.Controls.Add(t1)
         LoadLogin()
-        s1 = New SB_Help
+        HelpFile = New SB_Help
         PopulateHelpList()
         ab1.Text = "Monday to Friday " + vbCrLf + "9 AM to 5PM EST"
         ab2.Text = "Sample Software Co." + vbCrLf + "100 Sample Street." + vbCrLf + "Springfield, Oh 00000 "
@@ -71,12 +71,12 @@ Partial Public Class Form1
 
         HelpView.Nodes.Clear()
         ' The tree is built only when the sentinel "NO_OPTIONS_FOUND" is not returned.
-        If s1.GetAllHelpOptions.Trim <> "NO_OPTIONS_FOUND" Then
-            For iCounter = 0 To s1.helpOptions.Length - 1
-                HelpView.Nodes.Add(New TreeNode(s1.helpOptions(iCounter)))
+        If HelpFile.GetAllHelpOptions.Trim <> "NO_OPTIONS_FOUND" Then
+            For iCounter = 0 To HelpFile.helpOptions.Length - 1
+                HelpView.Nodes.Add(New TreeNode(HelpFile.helpOptions(iCounter)))
                 Dim HelpCats() As String
-                HelpCats = s1.GetHelpCats(s1.GetOptionID(s1.helpOptions(iCounter)))
-                If s1.ChildNodesExist Then
+                HelpCats = HelpFile.GetHelpCats(HelpFile.GetOptionID(HelpFile.helpOptions(iCounter)))
+                If HelpFile.ChildNodesExist Then
 
                     For iCounter2 = 0 To HelpCats.Length - 1
                         ' Nodes(iCounter) lines up with the option index because the tree was

@@ -148,11 +148,12 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Shows the clients of one group in AllClients ("Default Group": those in no known group)
-    ''' through the F1..F5 filters, files the infected ones in IPC, and counts the group in Xall.
+    ''' through the F1..F5 filters, files the infected ones in IPC, and counts the group in
+    ''' GroupClientCount.
     ''' </summary>
     Private Sub RefreshAllClients(ByVal GroupName As String)
         Dim Filters As New Hashtable From {{4, F1}, {3, F2}, {5, F3}, {8, F4}, {12, F5}}
-        Xall = 0
+        GroupClientCount = 0
         AllClients.Items.Clear()
         For Each PC As ClientPC In ClientCol
             Dim Group As String = "Default Group"
@@ -161,7 +162,7 @@ Partial Public Class Form1
             Next
             If PC.Infections <> "0" And PC.Infections <> "" Then UpdateIPC(PC, Group)
             If UCase(Group) <> UCase(GroupName) Then Continue For
-            Xall += 1
+            GroupClientCount += 1
             Dim Row As ListViewItem = AllClients.Items.Add(PC.AssignedName)
             Row.SubItems.Add(PC.IPAddress)
             Row.SubItems.Add(PC.Infections)

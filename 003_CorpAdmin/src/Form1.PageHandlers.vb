@@ -61,16 +61,16 @@ Partial Public Class Form1
         SearchView.BeginUpdate()
         SearchView.Nodes.Clear()
         Dim counter, options, options2 As Integer
-        s1.GetAllHelpOptions()
+        HelpFile.GetAllHelpOptions()
         ' options2 counts only the categories that produced hits. It therefore indexes the node
         ' just added, which counter would not, because categories with no hits add no node.
-        For counter = 0 To s1.helpOptions.Length - 1
-            Dim optionID As String = s1.GetOptionID(s1.helpOptions(counter))
-            s1.SearchForKeyWord(tb_search_help.Text.Trim, optionID)
-            If s1.NumOfKeySearch > 0 Then
-                SearchView.Nodes.Add(New TreeNode(s1.helpOptions(counter)))
-                For options = 0 To s1.help_search.Length - 1
-                    SearchView.Nodes(options2).Nodes.Add(New TreeNode(s1.help_search(options).Trim))
+        For counter = 0 To HelpFile.helpOptions.Length - 1
+            Dim optionID As String = HelpFile.GetOptionID(HelpFile.helpOptions(counter))
+            HelpFile.SearchForKeyWord(tb_search_help.Text.Trim, optionID)
+            If HelpFile.NumOfKeySearch > 0 Then
+                SearchView.Nodes.Add(New TreeNode(HelpFile.helpOptions(counter)))
+                For options = 0 To HelpFile.help_search.Length - 1
+                    SearchView.Nodes(options2).Nodes.Add(New TreeNode(HelpFile.help_search(options).Trim))
                     ' The same image index for both states keeps the result icon from changing
                     ' when it is selected.
                     SearchView.Nodes(options2).Nodes(options).SelectedImageIndex = 2
@@ -99,7 +99,7 @@ Partial Public Class Form1
                 ' The box is hidden while its text is replaced and bolded, and shown again once
                 ' formatting is done.
                 ViewHelp.Hide()
-                ViewHelp.Text = s1.GetHelpOption(HelpOption)
+                ViewHelp.Text = HelpFile.GetHelpOption(HelpOption)
                 MakeBold(ViewHelp)
                 ViewHelp.Show()
             End If
@@ -140,7 +140,7 @@ Partial Public Class Form1
             If SearchView.SelectedNode.GetNodeCount(True) = 0 Then
                 HelpOption = SearchView.SelectedNode.Text
                 tb_search_result.Hide()
-                tb_search_result.Text = s1.GetHelpOption(HelpOption)
+                tb_search_result.Text = HelpFile.GetHelpOption(HelpOption)
                 MakeBold(tb_search_result)
                 tb_search_result.Show()
                 Try

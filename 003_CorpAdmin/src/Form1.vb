@@ -19,8 +19,8 @@ Partial Public Class Form1
     Public SearchSoftwareResults As String
     Private Sync As DataSync
     Private Updates As Update
-    Private s1 As SB_Help
-    Private Xall As Long
+    Private HelpFile As SB_Help
+    Private GroupClientCount As Long
     Public Manager As Base.Base
     ''' <summary>
     ''' This field stays Nothing until a column is first chosen, so any comparison with it has to
