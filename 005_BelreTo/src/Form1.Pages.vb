@@ -158,17 +158,17 @@ Partial Public Class Form1
     ''' </summary>
     Private Function CheckForService() As Short
 
-        Dim tmpService As ServiceController
+        Dim Service As ServiceController
 
-        Dim coll As ServiceController() = ServiceController.GetServices
+        Dim Services As ServiceController() = ServiceController.GetServices
 
         Dim return_value As Short = 0
 
-        For Each tmpService In coll
+        For Each Service In Services
 
-            If (tmpService.DisplayName.Trim.Equals("TELBELOR Corporate Server")) Then
+            If (Service.DisplayName.Trim.Equals("TELBELOR Corporate Server")) Then
 
-                If tmpService.Status <> ServiceControllerStatus.Stopped Then
+                If Service.Status <> ServiceControllerStatus.Stopped Then
                     btn_next1.Enabled = False
                     btn_stop.Enabled = True
                     Return 2
@@ -191,16 +191,16 @@ Partial Public Class Form1
     Private Sub StartCorpServer()
         Try
 
-            Dim t As New ServiceController("TELBELOR Corporate Server")
+            Dim Server As New ServiceController("TELBELOR Corporate Server")
 
             ' Start is requested only from Stopped and does not wait for Running. Any exception is
             ' caught and dropped, so callers get no result; the status timer shows the real state.
-            If t.Status <> ServiceControllerStatus.Stopped Then
+            If Server.Status <> ServiceControllerStatus.Stopped Then
             Else
-                t.Start()
+                Server.Start()
             End If
 
-            t = Nothing
+            Server = Nothing
 
         Catch ex As Exception
 
@@ -212,18 +212,18 @@ Partial Public Class Form1
     Private Sub StopCorpServer()
         Try
 
-            Dim t As New ServiceController("TELBELOR Corporate Server")
+            Dim Server As New ServiceController("TELBELOR Corporate Server")
 
 
             ' Stop is requested only when not already Stopped and does not wait for the service to
             ' finish stopping.
-            If t.Status = ServiceControllerStatus.Stopped Then
+            If Server.Status = ServiceControllerStatus.Stopped Then
             Else
-                t.Stop()
+                Server.Stop()
                 btn_next1.Enabled = True
             End If
 
-            t = Nothing
+            Server = Nothing
 
         Catch ex As Exception
 
@@ -327,18 +327,18 @@ Partial Public Class Form1
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Dim g As New Form2(1)
-        g.Show()
+        Dim Tip As New Form2(1)
+        Tip.Show()
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        Dim g As New Form2(2)
-        g.Show()
+        Dim Tip As New Form2(2)
+        Tip.Show()
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
-        Dim g As New Form2(3)
-        g.Show()
+        Dim Tip As New Form2(3)
+        Tip.Show()
     End Sub
 #Region "Network Handling Code"
     Private Sub btn_next2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_next2.Click
@@ -403,18 +403,18 @@ Partial Public Class Form1
 
 #Region "Option Help"
     Private Sub LinkLabel6_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
-        Dim g As New Form2(4)
-        g.Show()
+        Dim Tip As New Form2(4)
+        Tip.Show()
     End Sub
 
     Private Sub LinkLabel4_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
-        Dim g As New Form2(6)
-        g.Show()
+        Dim Tip As New Form2(6)
+        Tip.Show()
     End Sub
 
     Private Sub LinkLabel5_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
-        Dim g As New Form2(5)
-        g.Show()
+        Dim Tip As New Form2(5)
+        Tip.Show()
     End Sub
 #End Region
 
@@ -436,24 +436,24 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Dim a As String
-        a = InputBox("Please enter a new Default Administrator password, by default the password is Admin" _
+        Dim NewPassword As String
+        NewPassword = InputBox("Please enter a new Default Administrator password, by default the password is Admin" _
         & vbNewLine & "We recommend you change this password for security reasons", "Default Administrator Password")
 
         ' A cancelled InputBox returns an empty string and is rejected here like blank input.
-        If Replace(a, " ", "") = "" Then
+        If Replace(NewPassword, " ", "") = "" Then
             MsgBox("Your new password must contain between 5 and 30 letters and/or charactors", MsgBoxStyle.Information, "Default Administrator Password")
             Exit Sub
         End If
         ' Length counts characters without spaces, but the stored value keeps them, e.g. "ab cd e"
         ' counts 5, passes, and is saved with its spaces.
-        If Len(Replace(a, " ", "")) < 5 Or Len(Replace(a, " ", "")) > 30 Then
+        If Len(Replace(NewPassword, " ", "")) < 5 Or Len(Replace(NewPassword, " ", "")) > 30 Then
             MsgBox("Your new password must contain between 5 and 30 letters and/or charactors", MsgBoxStyle.Information, "Default Administrator Password")
             Exit Sub
         End If
 
         ' DumpList encrypts this value for the Admin entry.
-        NewAdminPass = a
+        NewAdminPass = NewPassword
         MsgBox("SUCCESS: Your Default Administrator password has been updated!", MsgBoxStyle.Information, "Default Administrator Password")
     End Sub
 
