@@ -266,14 +266,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SyncAdmin_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SyncAdmin.Tick
-        Dim RebuildING As Int16 = 0
-        Dim theMac As String
-        Dim CRgroup As String
+        Dim Rebuilding As Int16 = 0
+        Dim RowMAC As String
+        Dim CurrentGroup As String
         Dim inGroup As String
         If Me.PCInfoName.Text = "" Then
-            CRgroup = "Default Group"
+            CurrentGroup = "Default Group"
         Else
-            CRgroup = Me.PCInfoName.Text
+            CurrentGroup = Me.PCInfoName.Text
         End If
 
         Try
@@ -282,7 +282,7 @@ Partial Public Class Form1
 
             Dim C As Integer
             For C = 0 To Me.AllGroups.Items.Count - 1
-                If CRgroup = Me.AllGroups.Items(C).Text Then
+                If CurrentGroup = Me.AllGroups.Items(C).Text Then
                     ' When GroupClientCount differs from the count in the current group's row, the
                     ' whole list is rebuilt instead of patched in place.
                     If GroupClientCount <> CLng(Me.AllGroups.Items(C).SubItems(1).Text) Then
@@ -296,18 +296,18 @@ Partial Public Class Form1
             Dim X As Integer
 
             For X = 0 To Me.AllClients.Items.Count - 1
-                theMac = Me.AllClients.Items(X).Tag
+                RowMAC = Me.AllClients.Items(X).Tag
                 ' ClientCol is keyed by MAC, and each row's Tag holds it. A tag with no matching
                 ' key throws, and the empty Catch ends the whole pass.
-                If Me.AllClients.Items(X).Tag = Me.ClientCol(theMac).MAC Then
+                If Me.AllClients.Items(X).Tag = Me.ClientCol(RowMAC).MAC Then
                     Dim LacksGroup As Int16 = 0
-                    If CRgroup = "Default Group" Then
+                    If CurrentGroup = "Default Group" Then
                         Dim Y As Long
                         For Y = 1 To Me.GroupCol.Count
                             ' In the default view, a client whose group matches any named group
                             ' (ignoring case) belongs elsewhere. Row 0 of AllGroups is the one
                             ' whose count is decremented.
-                            If UCase(Me.ClientCol.Item(theMac).group) = UCase(Me.GroupCol.Item(Y).GroupName) Then
+                            If UCase(Me.ClientCol.Item(RowMAC).Group) = UCase(Me.GroupCol.Item(Y).GroupName) Then
                                 Me.AllClients.Items(X).Remove()
                                 Me.AllGroups.Items(0).SubItems(1).Text = CStr(CDbl(Me.AllGroups.Items(0).SubItems(1).Text) - 1)
                                 ' Stepping back makes the next iteration revisit the row that
@@ -318,12 +318,12 @@ Partial Public Class Form1
                             End If
                         Next
                     Else
-                        inGroup = UCase(CRgroup)
-                        If UCase(Me.ClientCol.Item(theMac).group) <> inGroup Then
+                        inGroup = UCase(CurrentGroup)
+                        If UCase(Me.ClientCol.Item(RowMAC).Group) <> inGroup Then
                             Me.AllClients.Items(X).Remove()
                             Dim Q As Integer
                             For Q = 0 To Me.AllGroups.Items.Count - 1
-                                If CRgroup = Me.AllGroups.Items(Q).Text Then
+                                If CurrentGroup = Me.AllGroups.Items(Q).Text Then
                                     Me.AllGroups.Items(Q).SubItems(1).Text = CStr(CDbl(Me.AllGroups.Items(Q).SubItems(1).Text) - 1)
                                     Exit For
                                 End If
@@ -337,21 +337,21 @@ Partial Public Class Form1
                     If LacksGroup = 0 Then
                         ' Each cell is written only when it differs, so unchanged cells are not
                         ' redrawn on every tick.
-                        If Me.AllClients.Items(X).Text <> Me.ClientCol.Item(theMac).AssignedName Then
-                            Me.AllClients.Items(X).Text = Me.ClientCol(theMac).AssignedName
+                        If Me.AllClients.Items(X).Text <> Me.ClientCol.Item(RowMAC).AssignedName Then
+                            Me.AllClients.Items(X).Text = Me.ClientCol(RowMAC).AssignedName
                         End If
-                        If Me.AllClients.Items(X).SubItems(1).Text <> Me.ClientCol.Item(theMac).IpAddress Then
-                            Me.AllClients.Items(X).SubItems(1).Text = Me.ClientCol.Item(theMac).IpAddress
+                        If Me.AllClients.Items(X).SubItems(1).Text <> Me.ClientCol.Item(RowMAC).IPAddress Then
+                            Me.AllClients.Items(X).SubItems(1).Text = Me.ClientCol.Item(RowMAC).IPAddress
                         End If
-                        If Me.AllClients.Items(X).SubItems(4).Text <> Me.ClientCol.Item(theMac).User Then
-                            Me.AllClients.Items(X).SubItems(4).Text = Me.ClientCol.Item(theMac).User
+                        If Me.AllClients.Items(X).SubItems(4).Text <> Me.ClientCol.Item(RowMAC).User Then
+                            Me.AllClients.Items(X).SubItems(4).Text = Me.ClientCol.Item(RowMAC).User
                         End If
-                        If Me.AllClients.Items(X).SubItems(2).Text <> Me.ClientCol.Item(theMac).Infections Then
-                            Me.AllClients.Items(X).SubItems(2).Text = Me.ClientCol.Item(theMac).Infections
+                        If Me.AllClients.Items(X).SubItems(2).Text <> Me.ClientCol.Item(RowMAC).Infections Then
+                            Me.AllClients.Items(X).SubItems(2).Text = Me.ClientCol.Item(RowMAC).Infections
                         End If
 
-                        Me.StatusText(Me.ClientCol.Item(theMac).status, X, Me.ClientCol.Item(theMac).LastHeartBeat, Me.ClientCol.Item(theMac).Version)
-                        RebuildING = 1
+                        Me.StatusText(Me.ClientCol.Item(RowMAC).Status, X, Me.ClientCol.Item(RowMAC).LastHeartBeat, Me.ClientCol.Item(RowMAC).Version)
+                        Rebuilding = 1
                     End If
 
 
@@ -364,41 +364,41 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub StatusText(ByVal S As String, ByVal Y As Integer, Optional ByVal TM As String = "", Optional ByVal VR As String = "")
+    Private Sub StatusText(ByVal Status As String, ByVal Row As Integer, Optional ByVal HeartBeat As String = "", Optional ByVal Version As String = "")
 
-        If S = "1" Then
+        If Status = "1" Then
             ' Image indexes used across the form: 4 client online, 5 offline, 8 ignored, 12
             ' unlicensed, 3 PC online but client offline.
-            Me.AllClients.Items(Y).ImageIndex = 4
-            If VR = "" Then
-                If Me.AllClients.Items(Y).SubItems(3).Text <> "Client Online" Then
-                    Me.AllClients.Items(Y).SubItems(3).Text = "Client Online"
+            Me.AllClients.Items(Row).ImageIndex = 4
+            If Version = "" Then
+                If Me.AllClients.Items(Row).SubItems(3).Text <> "Client Online" Then
+                    Me.AllClients.Items(Row).SubItems(3).Text = "Client Online"
                 End If
             Else
                 ' The version is appended when one is known.
-                If Me.AllClients.Items(Y).SubItems(3).Text <> "Client Online v" & VR Then
-                    Me.AllClients.Items(Y).SubItems(3).Text = "Client Online v" & VR
+                If Me.AllClients.Items(Row).SubItems(3).Text <> "Client Online v" & Version Then
+                    Me.AllClients.Items(Row).SubItems(3).Text = "Client Online v" & Version
                 End If
             End If
-        ElseIf S = "0" AndAlso DateDiff("n", TM, Me.SvrTime) > 10 Then
-            Me.AllClients.Items(Y).ImageIndex = 5
-            If Me.AllClients.Items(Y).SubItems(3).Text <> "PC Offline" Then
-                Me.AllClients.Items(Y).SubItems(3).Text = "PC Offline"
+        ElseIf Status = "0" AndAlso DateDiff("n", HeartBeat, Me.SvrTime) > 10 Then
+            Me.AllClients.Items(Row).ImageIndex = 5
+            If Me.AllClients.Items(Row).SubItems(3).Text <> "PC Offline" Then
+                Me.AllClients.Items(Row).SubItems(3).Text = "PC Offline"
             End If
-        ElseIf S = "10" Then
-            Me.AllClients.Items(Y).ImageIndex = 8
-            If Me.AllClients.Items(Y).SubItems(3).Text <> "PC on Ignore List" Then
-                Me.AllClients.Items(Y).SubItems(3).Text = "PC on Ignore List"
+        ElseIf Status = "10" Then
+            Me.AllClients.Items(Row).ImageIndex = 8
+            If Me.AllClients.Items(Row).SubItems(3).Text <> "PC on Ignore List" Then
+                Me.AllClients.Items(Row).SubItems(3).Text = "PC on Ignore List"
             End If
-        ElseIf S = "12" Then
-            Me.AllClients.Items(Y).ImageIndex = 12
-            If Me.AllClients.Items(Y).SubItems(3).Text <> "Client Installed: Unlicensed" Then
-                Me.AllClients.Items(Y).SubItems(3).Text = "Client Installed: Unlicensed"
+        ElseIf Status = "12" Then
+            Me.AllClients.Items(Row).ImageIndex = 12
+            If Me.AllClients.Items(Row).SubItems(3).Text <> "Client Installed: Unlicensed" Then
+                Me.AllClients.Items(Row).SubItems(3).Text = "Client Installed: Unlicensed"
             End If
         Else
-            Me.AllClients.Items(Y).ImageIndex = 3
-            If Me.AllClients.Items(Y).SubItems(3).Text <> "PC Online/Client Offline" Then
-                Me.AllClients.Items(Y).SubItems(3).Text = "PC Online/Client Offline"
+            Me.AllClients.Items(Row).ImageIndex = 3
+            If Me.AllClients.Items(Row).SubItems(3).Text <> "PC Online/Client Offline" Then
+                Me.AllClients.Items(Row).SubItems(3).Text = "PC Online/Client Offline"
             End If
 
         End If

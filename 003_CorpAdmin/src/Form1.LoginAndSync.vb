@@ -16,9 +16,7 @@ Partial Public Class Form1
         Dim Infections As String
         Dim Version As String
     End Structure
-End Class
 
-Partial Public Class Form1
     Private Shared ClientChannel As Runtime.Remoting.Channels.Tcp.TcpClientChannel
 
 #Region " Login and sync"

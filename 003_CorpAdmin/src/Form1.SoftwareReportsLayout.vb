@@ -22,7 +22,7 @@ Partial Public Class Form1
     ''' <summary>Lays out the users (t5), software (t6) and reports (t7) pages.</summary>
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Form1))
-        Dim Page As System.Drawing.Color = System.Drawing.Color.FromArgb(211, 213, 239)
+        Dim PageColor As System.Drawing.Color = System.Drawing.Color.FromArgb(211, 213, 239)
 
         ' t5: console users and live sessions
         Label46.Size = New System.Drawing.Size(336, 16)
@@ -52,11 +52,11 @@ Partial Public Class Form1
         Place(t5, PictureBox24, 8, 256, 877, 2)
         Place(t5, PictureBox25, 8, 520, 877, 2)
         For Each P As PictureBox In {PictureBox9, PictureBox17, PictureBox5, PictureBox24, PictureBox25}
-            P.BackColor = Page
+            P.BackColor = PageColor
         Next
 
         ' t6: software packages and the installed-software search
-        t6.BackColor = Page
+        t6.BackColor = PageColor
         t6.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold)
         t6.ImageIndex = 3
         t6.Location = New System.Drawing.Point(4, 24)
@@ -92,11 +92,11 @@ Partial Public Class Form1
         Place(t6, PictureBox16, 8, 520, 877, 2)
         Place(t6, PictureBox26, 8, 8, 877, 2)
         For Each P As PictureBox In {PictureBox34, PictureBox14, PictureBox15, PictureBox16, PictureBox26}
-            P.BackColor = Page
+            P.BackColor = PageColor
         Next
 
         ' t7: reports; PictureBox32 and PictureBox31 are the backgrounds, so they go on last
-        t7.BackColor = Page
+        t7.BackColor = PageColor
         t7.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold)
         t7.ImageIndex = 8
         t7.Location = New System.Drawing.Point(4, 24)
@@ -140,7 +140,7 @@ Partial Public Class Form1
         Place(t7, Save_CVS, 664, 504, 96, 22, "Save CSV")
         Place(t7, Save_XML, 768, 504, 96, 22, "Save XML")
         Place(t7, PictureBox35, 16, 16, 48, 48)
-        PictureBox35.BackColor = Page
+        PictureBox35.BackColor = PageColor
         For Each C As Control In {D2, D3, C1, C2, C3, C5, C6, Label31, AllReports, PictureBox33, PictureBox32, PictureBox31}
             t7.Controls.Add(C)
         Next
